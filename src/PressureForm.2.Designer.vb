@@ -1,0 +1,57 @@
+Partial Class PressureForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CalibrationsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProductsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExistingCALVETOFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents tmpHlpBtn As Button
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents FileToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ManageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeadWeightTesterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnitsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutMivoLinToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContactInformationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents wsResultPnl As System.Windows.Forms.Panel
+    Friend WithEvents Label36 As Label
+    Friend WithEvents CALVETODataFileToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Label34 As Label
+    Friend WithEvents TesterInfoPnl As Panel
+    Friend WithEvents PressRange As Label
+    Friend WithEvents CertDate As Label
+    Friend WithEvents CertNo As Label
+    Friend WithEvents TestSN As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents lblConversion As Label
+    Friend WithEvents cboUnits As System.Windows.Forms.ComboBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents lblPressure As System.Windows.Forms.Label
+    Friend WithEvents lblCodeResult As System.Windows.Forms.Label
+    Friend WithEvents lblTrimResult As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents txtHeadUnc As System.Windows.Forms.TextBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents txtTemperatureUnc As System.Windows.Forms.TextBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents btnGravity As System.Windows.Forms.Button
+    Friend WithEvents cboFluid As System.Windows.Forms.ComboBox
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents TargetContrlPnl As TabControl
+    Friend WithEvents TargPressPnl As TabPage
+    Friend WithEvents lblTP As Label
+    Friend WithEvents txtTarget As TextBox
+    Friend WithEvents txtStep As TextBox
+End Class

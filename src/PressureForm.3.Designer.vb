@@ -1,0 +1,56 @@
+Partial Class PressureForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnStepUp As System.Windows.Forms.Button
+    Friend WithEvents btnStepDown As System.Windows.Forms.Button
+    Friend WithEvents WeightStackPnl As System.Windows.Forms.TabPage
+    Friend WithEvents lblWSC As System.Windows.Forms.Label
+    Friend WithEvents txtCode As System.Windows.Forms.TextBox
+    Friend WithEvents txtTrimMass As System.Windows.Forms.TextBox
+    Friend WithEvents lblTrimBox As System.Windows.Forms.Label
+    Friend WithEvents tbPanel As System.Windows.Forms.Panel
+    Friend WithEvents ResetTB As System.Windows.Forms.Button
+    Friend WithEvents ShowTable As System.Windows.Forms.Button
+    Friend WithEvents AddPoint As System.Windows.Forms.Button
+    Friend WithEvents lblStep As System.Windows.Forms.Label
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents lblInverted As System.Windows.Forms.Label
+    Friend WithEvents MultiPanel As System.Windows.Forms.Panel
+    Friend WithEvents Generate As System.Windows.Forms.Button
+    Friend WithEvents startLbl As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents FallingRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents RiseFallRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents RisingRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents incrP As System.Windows.Forms.TextBox
+    Friend WithEvents maxP As System.Windows.Forms.TextBox
+    Friend WithEvents minP As System.Windows.Forms.TextBox
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents pointsList As System.Windows.Forms.DataGridView
+    Friend WithEvents targetPoint As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents snglmultiBtn As System.Windows.Forms.Button
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents targPnl1 As System.Windows.Forms.Panel
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents InsertPointToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeletePointToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Reset As System.Windows.Forms.Button
+    Friend WithEvents resultSubPnl As System.Windows.Forms.Panel
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents TBmemoryLbl As System.Windows.Forms.Label
+    Friend WithEvents linklbl As System.Windows.Forms.LinkLabel
+    Friend WithEvents hideObs As System.Windows.Forms.CheckBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents HelpToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CustomUnitsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class PressureForm
+    Inherits Form
+
+End Class
