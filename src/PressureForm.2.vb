@@ -223,6 +223,18 @@ Partial Public Class PressureForm
 
         Return ReTurnV
     End Function
+    ''' <summary>
+    ''' Makes the data folder and a new data file holding only the install date, which the trial
+    ''' counts from, and the Inbox, Processed and Failed folders of the start-up import.
+    ''' </summary>
+    Private Sub createCALVETOFile(ByVal dir As String, ByVal fileName As String)
+        My.Computer.FileSystem.CreateDirectory(dir)
+        Dim newFile As New XDocument(New XElement("aplxdata", New XElement("installdate", Today.ToString("yyyy-MM-dd"))))
+        newFile.Save(dir & fileName)
+        My.Computer.FileSystem.CreateDirectory(dir & "\Inbox")
+        My.Computer.FileSystem.CreateDirectory(dir & "\Processed")
+        My.Computer.FileSystem.CreateDirectory(dir & "\Failed")
+    End Sub
 #End Region
     Friend Function getSelectedDWT() As PressureReference
         If ReferenceList IsNot Nothing Then
@@ -247,6 +259,19 @@ Partial Public Class PressureForm
         Return Nothing
     End Function
 #Region "Unit Management"
+    ''' <summary>
+    ''' Unit name to kPa per unit: the built-in units of the standard data first, then the custom
+    ''' units of the data file, as frmUserUnit and ImportUnitsFile write them.
+    ''' </summary>
+    Public Function getAllUnitConversions() As Dictionary(Of String, Double)
+        Dim conversions As New Dictionary(Of String, Double)
+        For Each root In {standardData.Root, XDocument.Load(calvetoFilePath).Root}
+            For Each uc In root.Elements("units").Elements("unitconversion")
+                conversions(uc.@Unit) = Val(uc.Elements("Factor").Value)
+            Next
+        Next
+        Return conversions
+    End Function
     Private Sub cboUnits_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboUnits.SelectedIndexChanged
         Try
             Select Case cboUnits.SelectedItem.ToString

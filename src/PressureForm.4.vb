@@ -223,6 +223,26 @@ Partial Public Class PressureForm
         End Try
     End Function
 
+    ''' <summary>
+    ''' Reloads the references from the data file and lists their ranges, leaving out obsolete
+    ''' references while hideObs is checked. The selected range stays selected where it is still listed.
+    ''' </summary>
+    Public Sub updatePistonList()
+        Dim selected As String = ""
+        If cboModelRange.SelectedItem IsNot Nothing Then selected = cboModelRange.SelectedItem.ToString
+        loadUserReferences()
+        cboModelRange.Items.Clear()
+        For Each ref As PressureReference In ReferenceList
+            If Not (hideObs.Checked AndAlso InStr(ref.CertNo, "OBSOLETE") > 0) Then
+                For Each r As Range In ref.getRanges
+                    cboModelRange.Items.Add(r)
+                    If r.ToString = selected Then cboModelRange.SelectedItem = r
+                Next
+            End If
+        Next
+        If cboModelRange.SelectedIndex < 0 AndAlso cboModelRange.Items.Count > 0 Then cboModelRange.SelectedIndex = 0
+    End Sub
+
     Private Sub pistonChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboModelRange.SelectedIndexChanged
 
         ' This stays False while the combos are rebuilt and is set True only at the end of the

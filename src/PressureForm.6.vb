@@ -146,54 +146,7 @@ Partial Public Class PressureForm
                             ' run.
                             r.Cells(0).Style.ForeColor = Color.Black
                             r.Cells(0).Style.Font = New Font(pointsList.DefaultCellStyle.Font, FontStyle.Regular)
-                            newRow("Target Pressure") = tempTP.Target
-                            newRow("Ref. Uncertainty") = NumStr(tempTP.Uncertainty, 2)
-                            newRow("Test Units") = cboUnits.Text
-                            newRow("Conversion Factor") = tempTP.UnitFactor
-                            If Not tempTP.PressRef.isDigital Then
-                                ' Non-digital points use the single "Calculated Pressure" column.
-                                ' The zero-target branch above writes the Rising/Falling columns
-                                ' instead.
-                                newRow("Calculated Pressure") = NumStr(tempTP.Pressure, 6)
-                                newRow("Weights Loaded") = tempTP.currentWS.Code
-                                newRow("Trim Mass (g)") = tempTP.TrimMass
-                                newRow("Gravity (m/s²)") = tempTP.Gravity
-                                newRow("Gravity Uncert (m/s²)") = tempTP.GravityUnc
-
-                            Else
-                                newRow("Calculated Pressure") = calculatedPressureRising
-                                newRow("Dig. Ref. Display (Rising)") = calculatedDisplayRising
-                                newRow("Dig. Ref. Display (Falling)") = calculatedDisplayFalling
-                                newRow("Dig. Ref. Units") = digUnits
-                            End If
-                            newRow("Temperature (ºC)") = tempTP.Temperature
-                            newRow("Temperature Uncert (ºC)") = tempTP.TempUnc
-                            newRow("Head (mm)") = tempTP.Head
-                            newRow("Head Uncert (mm)") = tempTP.HeadUnc
-
-                            newRow("Reference") = cboModelRange.Text
-                            newRow("Weight Set") = cboWeightSet.Text
-                            newRow("Certificate") = getSelectedDWT.CertNo
-                            newRow("Test Medium") = cboFluid.Text
-                            If IUTInfoProvided Then
-                                newRow("Corr. Uncertainty") = NumStr(getCorrectionUncertainty(tempTP), 2)
-                                If tempTP.PressRef.isDigital Then
-                                    newRow("Repeatability") = digRepTB.Text
-                                    newRow("Instr. Type") = digInstType.Text
-                                    newRow("Resolution") = digResTB.Text
-                                    newRow("On/Off Nominal") = "On Nominal"
-                                Else
-                                    newRow("Repeatability") = txtRepeatability.Text
-                                    newRow("Instr. Type") = cboGaugeIndicator.Text
-                                    newRow("Resolution") = txtResolution.Text
-                                    newRow("On/Off Nominal") = cboOnOffNominal.Text
-                                End If
-                            Else
-                                newRow("Repeatability") = 0
-                                newRow("Instr. Type") = "N/A"
-                                newRow("Resolution") = 0
-                                newRow("On/Off Nominal") = "N/A"
-                            End If
+                            fillPointRow(newRow, tempTP, calculatedPressureRising, calculatedDisplayRising, calculatedDisplayFalling)
                             tempTable.Rows.Add(newRow)
                         End If
                     End If
@@ -223,6 +176,89 @@ Partial Public Class PressureForm
             Catch ex As InvalidCastException
             End Try
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes a calculated point into a row of testPoints' layout. For a digital reference the
+    ''' pressure and the displays for both directions come from the caller.
+    ''' </summary>
+    Private Sub fillPointRow(newRow As DataRow, tempTP As TestPoint, calculatedPressureRising As Double, calculatedDisplayRising As Double, calculatedDisplayFalling As Double)
+            newRow("Target Pressure") = tempTP.Target
+            newRow("Ref. Uncertainty") = NumStr(tempTP.Uncertainty, 2)
+            newRow("Test Units") = cboUnits.Text
+            newRow("Conversion Factor") = tempTP.UnitFactor
+            If Not tempTP.PressRef.isDigital Then
+                ' Non-digital points use the single "Calculated Pressure" column.
+                ' The zero-target branch above writes the Rising/Falling columns
+                ' instead.
+                newRow("Calculated Pressure") = NumStr(tempTP.Pressure, 6)
+                newRow("Weights Loaded") = tempTP.currentWS.Code
+                newRow("Trim Mass (g)") = tempTP.TrimMass
+                newRow("Gravity (m/s²)") = tempTP.Gravity
+                newRow("Gravity Uncert (m/s²)") = tempTP.GravityUnc
+
+            Else
+                newRow("Calculated Pressure") = calculatedPressureRising
+                newRow("Dig. Ref. Display (Rising)") = calculatedDisplayRising
+                newRow("Dig. Ref. Display (Falling)") = calculatedDisplayFalling
+                newRow("Dig. Ref. Units") = digUnits
+            End If
+            newRow("Temperature (ºC)") = tempTP.Temperature
+            newRow("Temperature Uncert (ºC)") = tempTP.TempUnc
+            newRow("Head (mm)") = tempTP.Head
+            newRow("Head Uncert (mm)") = tempTP.HeadUnc
+
+            newRow("Reference") = cboModelRange.Text
+            newRow("Weight Set") = cboWeightSet.Text
+            newRow("Certificate") = getSelectedDWT.CertNo
+            newRow("Test Medium") = cboFluid.Text
+            If IUTInfoProvided Then
+                newRow("Corr. Uncertainty") = NumStr(getCorrectionUncertainty(tempTP), 2)
+                If tempTP.PressRef.isDigital Then
+                    newRow("Repeatability") = digRepTB.Text
+                    newRow("Instr. Type") = digInstType.Text
+                    newRow("Resolution") = digResTB.Text
+                    newRow("On/Off Nominal") = "On Nominal"
+                Else
+                    newRow("Repeatability") = txtRepeatability.Text
+                    newRow("Instr. Type") = cboGaugeIndicator.Text
+                    newRow("Resolution") = txtResolution.Text
+                    newRow("On/Off Nominal") = cboOnOffNominal.Text
+                End If
+            Else
+                newRow("Repeatability") = 0
+                newRow("Instr. Type") = "N/A"
+                newRow("Resolution") = 0
+                newRow("On/Off Nominal") = "N/A"
+            End If
+    End Sub
+
+    ''' <summary>
+    ''' Adds the point shown to TestBuilder as one row, written as a point of a list is written.
+    ''' A point with an alarm is not added.
+    ''' </summary>
+    Private Sub AddTable_Click(sender As Object, e As EventArgs) Handles AddPoint.Click
+        If TP.Alarm1 <> "" Or TP.Alarm2 <> "" Then Exit Sub
+        Dim displayRising, displayFalling As Double
+        If TP.PressRef.isDigital Then
+            ' A list point gets the reference display for both directions, so the shown point does too.
+            Dim tempTP As TestPoint = TP.Clone()
+            Dim findStack As Integer = If(TargetContrlPnl.SelectedTab Is TruePressTab, 1, 0)
+            tempTP.isRising = True
+            RecalcPoint(tempTP, findStack)
+            displayRising = tempTP.DigDisplay
+            tempTP.isRising = False
+            RecalcPoint(tempTP, findStack)
+            displayFalling = tempTP.DigDisplay
+        End If
+        Dim newRow = testPoints.NewRow()
+        fillPointRow(newRow, TP, TP.Pressure, displayRising, displayFalling)
+        ' The weight stack tab has no target pressure.
+        If TargetContrlPnl.SelectedTab Is WeightStackPnl Then newRow("Target Pressure") = "-"
+        testPoints.Rows.Add(newRow)
+        TestBuilder.testGrid.AutoGenerateColumns = True
+        TestBuilder.testGrid.DataSource = testPoints
+        TestBuilder.Show()
     End Sub
 
     Private Sub ShowTable_Click(sender As Object, e As EventArgs) Handles ShowTable.Click
