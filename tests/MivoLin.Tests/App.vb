@@ -1,0 +1,107 @@
+Imports System.Collections.Concurrent
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's forms on one UI thread, against a data folder of the tests' own
+''' (XDG_CONFIG_HOME), and answers the modal dialogs the program opens.
+''' </summary>
+Public NotInheritable Class App
+    Public Shared ReadOnly ConfigDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "mivolin-tests-" & Process.GetCurrentProcess().Id)
+    Public Shared ReadOnly DataDir As String = IO.Path.Combine(ConfigDir, "MivoLin")
+    Public Shared ReadOnly DataFile As String = IO.Path.Combine(DataDir, "APLdata.aplx")
+    ''' <summary>Captions and texts of the dialogs no test expected; they are cancelled.</summary>
+    Public Shared ReadOnly Unexpected As New List(Of String)
+    Private Shared ReadOnly work As New BlockingCollection(Of Action)
+    Private Shared ReadOnly answers As New Queue(Of Action(Of Form))
+    Private Shared watcher As System.Windows.Forms.Timer
+
+    Shared Sub New()
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", ConfigDir)
+        Dim t As New Thread(Sub()
+                                For Each a In work.GetConsumingEnumerable()
+                                    a()
+                                Next
+                            End Sub)
+        t.IsBackground = True
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+    End Sub
+
+    ''' <summary>Runs the action on the UI thread and waits for it; its exception fails the test.</summary>
+    Public Shared Sub Run(action As Action)
+        Dim failure As Exception = Nothing
+        Using done As New ManualResetEventSlim
+            work.Add(Sub()
+                         Try
+                             If watcher Is Nothing Then
+                                 watcher = New System.Windows.Forms.Timer With {.Interval = 100}
+                                 AddHandler watcher.Tick, AddressOf Watch
+                                 watcher.Start()
+                             End If
+                             Unexpected.Clear()
+                             answers.Clear()
+                             action()
+                         Catch ex As Exception
+                             failure = ex
+                         Finally
+                             done.Set()
+                         End Try
+                     End Sub)
+            If Not done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("UI thread blocked")
+        End Using
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
+    End Sub
+
+    ''' <summary>The next modal dialog that opens is handed to answer, in the order given.</summary>
+    Public Shared Sub Expect(answer As Action(Of Form))
+        answers.Enqueue(answer)
+    End Sub
+
+    Private Shared Sub Watch(sender As Object, e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            If f.Modal AndAlso f.Visible AndAlso f.Tag IsNot "answered" Then
+                f.Tag = "answered"
+                If answers.Count > 0 Then
+                    answers.Dequeue()(f)
+                Else
+                    Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    Unexpected.Add(f.Text & If(text Is Nothing, "", ": " & CStr(text.GetValue(f))))
+                    f.DialogResult = DialogResult.Cancel
+                End If
+            End If
+        Next
+    End Sub
+
+    ''' <summary>The text of a message box (Mono keeps it in a private field).</summary>
+    Public Shared Function MessageText(f As Form) As String
+        Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+    End Function
+
+    ''' <summary>Closes every form and empties the data folder.</summary>
+    Public Shared Sub FreshDataFolder()
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        If IO.Directory.Exists(DataDir) Then IO.Directory.Delete(DataDir, True)
+    End Sub
+
+    ''' <summary>A data file holding the demo testers of the program's standard data.</summary>
+    Public Shared Sub WriteDemoDataFile(ParamArray extra As XElement())
+        FreshDataFolder()
+        IO.Directory.CreateDirectory(DataDir)
+        Dim standard = XDocument.Parse(Global.MivoLin.My.Resources.Resources.standard)
+        Dim data As New XDocument(New XElement("aplxdata", New XElement("installdate", Today.ToString("yyyy-MM-dd")),
+                                               standard.Root.Elements("pressurebalance"), extra))
+        data.Save(DataFile)
+    End Sub
+
+    ''' <summary>Starts the main window as the program does: the default instance, shown.</summary>
+    Public Shared Function StartMainForm() As Global.MivoLin.PressureForm
+        Dim pf = Global.MivoLin.My.MyProject.Forms.PressureForm
+        pf.Show()
+        Application.DoEvents()
+        Return pf
+    End Function
+End Class

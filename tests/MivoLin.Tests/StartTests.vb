@@ -1,0 +1,21 @@
+Public Class StartTests
+
+    <Fact>
+    Public Sub FirstStartOffersDemoDataAndComputesATarget()
+        App.Run(Sub()
+                    App.FreshDataFolder()
+                    App.Expect(Sub(f) CType(f, Global.MivoLin.firstUseFrm).demoBtn.PerformClick())
+                    Dim pf = App.StartMainForm()
+                    Assert.True(IO.File.Exists(App.DataFile))
+                    Assert.True(IO.Directory.Exists(IO.Path.Combine(App.DataDir, "Inbox")))
+                    Assert.Equal(2, pf.cboModelRange.Items.Count)
+                    pf.txtTarget.Text = "3150"
+                    pf.ReCalcForm()
+                    Assert.Equal("1,2,6-8,10", pf.lblCodeResult.Text)
+                    Assert.InRange(CDbl(pf.lblPressure.Text), 3150 * 0.995, 3150 * 1.005)
+                    Assert.True(CDbl(pf.lblUnc.Text) > 0)
+                    Assert.Empty(App.Unexpected)
+                End Sub)
+    End Sub
+
+End Class
