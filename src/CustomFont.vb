@@ -11,6 +11,9 @@ Module CustomFont
                 LoadFont()
             End If
 
+            ' Mono draws a font of a private collection as empty boxes. By its family name it draws
+            ' the installed font (Debian's fonts-dseg), or its default font where that is missing.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then Return New Font(_pfc.Families(0).Name, Size, style)
             ' Families(0) is the only family this collection is given.
             Return New Font(_pfc.Families(0), Size, style)
 

@@ -48,6 +48,9 @@ Partial Public Class PressureForm
         With testPoints.Columns
             .Add("Target Pressure", System.Type.GetType("System.String"))
             .Add("Calculated Pressure", System.Type.GetType("System.Decimal"))
+            .Add("Dig. Ref. Display (Rising)", System.Type.GetType("System.Decimal"))
+            .Add("Dig. Ref. Display (Falling)", System.Type.GetType("System.Decimal"))
+            .Add("Dig. Ref. Units")
             .Add("Ref. Uncertainty")
             .Add("Corr. Uncertainty")
             .Add("Test Units")
@@ -83,7 +86,7 @@ Partial Public Class PressureForm
         If lastPoint.Count > 0 Then 'load last point
             Try
                 cboModelRange.SelectedIndex = lastPoint(0).pist
-                cboWeightSet.SelectedItem = CInt(lastPoint(0).ws)
+                cboWeightSet.SelectedIndex = CInt(lastPoint(0).ws)
                 If lastPoint(0).ambTemp <> "" Then
                     TP.Temperature = lastPoint(0).ambTemp
                 End If
@@ -342,7 +345,7 @@ txtResolution.KeyPress, txtTolerance.KeyPress
         End If
     End Sub
     Private Sub TriggerEvent() Handles cboFluid.SelectedIndexChanged, txtTarget.Validated, txtCode.Leave, txtTrimMass.Leave, digTargTB.Leave, digRepTB.Leave, digResTB.Leave, txtTolerance.Leave, txtTemperatureUnc.Validated, txtTemperature.Validated, txtHeadUnc.Validated, _
-        txtHead.Validated
+        txtHead.Validated, IUTReadingTB.Validated
         If haltValidation = False Then
             If CheckInputs() Then ' cant do anything until everything is properly input
                 ReCalcForm()

@@ -129,8 +129,8 @@ Partial Public Class PressureForm
                     Next
 
                     ' A piston with no accepted ranges is left out, and its weight sets go with
-                    ' it.
-                    If refEnt.getRanges.Count > 0 Then
+                    ' it. getRanges gives Nothing for no ranges.
+                    If refEnt.getRanges IsNot Nothing Then
                         ReferenceList.Add(refEnt)
                     End If
 
@@ -169,6 +169,7 @@ Partial Public Class PressureForm
                     refEnt.SerialNumber = el.Elements("sn").Value
                     refEnt.Manufacturer = el.Elements("manufacturer").Value
                     refEnt.Model = el.Elements("model").Value
+                    refEnt.Fluid = el.Elements("fluid").Value
 
                     Dim model As String = el.Elements("model").Value
                     Dim sn As String = el.Elements("sn").Value

@@ -397,13 +397,12 @@ Partial Public Class PressureForm
 
     End Sub
 
-    Private Sub btnGravity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGravity.Click
+    Private Sub btnGravity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGravity.Click, GravityToolStripMenuItem.Click
 
         ' Disposing the default form instance makes the next reference build a new one, so the
         ' dialog reloads its state.
         frmGravity.Dispose() ' close form so it reloads:
 
-        frmGravity.Size = frmGravity.startSize
         frmGravity.StartPosition = FormStartPosition.Manual
         ' The dialog opens 10 px up and left of the button.
         frmGravity.Location = btnGravity.PointToScreen(New Point(-10, -10))

@@ -103,8 +103,7 @@ Partial Public Class PressureForm
                             r.Cells(0).Style.ForeColor = Color.Black
                             r.Cells(0).Style.Font = New Font(pointsList.DefaultCellStyle.Font, FontStyle.Regular)
                             newRow("Target Pressure") = tempTP.Target
-                            newRow("Calculated Pressure (Rising)") = 0
-                            newRow("Calculated Pressure (Falling)") = 0
+                            newRow("Calculated Pressure") = 0
                             newRow("Ref. Uncertainty") = NumStr(tempTP.Uncertainty, 2)
                             newRow("Test Units") = cboUnits.Text
                             newRow("Conversion Factor") = tempTP.UnitFactor
@@ -188,9 +187,8 @@ Partial Public Class PressureForm
             newRow("Test Units") = cboUnits.Text
             newRow("Conversion Factor") = tempTP.UnitFactor
             If Not tempTP.PressRef.isDigital Then
-                ' Non-digital points use the single "Calculated Pressure" column.
-                ' The zero-target branch above writes the Rising/Falling columns
-                ' instead.
+                ' Non-digital points fill only "Calculated Pressure"; a digital reference also
+                ' has its display for both directions.
                 newRow("Calculated Pressure") = NumStr(tempTP.Pressure, 6)
                 newRow("Weights Loaded") = tempTP.currentWS.Code
                 newRow("Trim Mass (g)") = tempTP.TrimMass
@@ -339,7 +337,7 @@ Partial Public Class PressureForm
         snglmultiBtn.PerformClick()
     End Sub
 
-    Private Sub ExitToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem1.Click
+    Private Sub ExitToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem1.Click, QuitToolStripMenuItem.Click, ExitToolStripMenuItem2.Click
         Me.Close()
     End Sub
 

@@ -139,7 +139,7 @@ Partial Public Class PressureForm
                     Next
                     ' The hash is built from the A0 text followed by the dist text. Both come
                     ' from the header array, so every piston has them.
-                    newNode5.InnerText = MakeDesHash(String.Concat(newNode3("A0").InnerText, newNode3("dist").InnerText), "XXXXXXXX")
+                    newNode5.InnerText = MakeDesHash(String.Concat(newNode3("A0").InnerText, newNode3("dist").InnerText), "CHANGEME")
                     line = streamReader.ReadLine()  'read next Piston header or the weightset header
                 Loop
                 'Add the Weight Set

@@ -23,7 +23,7 @@ Partial Public Class PressureForm
             lblUnc.Font = New System.Drawing.Font(lblUnc.Font, FontStyle.Bold) 'make text, bold = out of spec
         End If
     End Sub
-    Private Sub AboutMivoLinToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutMivoLinToolStripMenuItem.Click
+    Private Sub AboutMivoLinToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutMivoLinToolStripMenuItem.Click, AboutToolStripMenuItem1.Click
         AboutBox1.ShowDialog() 'bring up 'about' box
     End Sub
     Private Sub ContactInformationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContactInformationToolStripMenuItem.Click
@@ -34,6 +34,36 @@ Partial Public Class PressureForm
     End Sub
     Private Sub HelpToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem2.Click, HelpToolStripMenuItem4.Click
         Help.ShowHelp(Me, Application.StartupPath & "\Resources\mivolinhlp.chm")
+    End Sub
+    Private Sub HelpPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmpHlpBtn.Click, Button5.Click, Button7.Click, Button16.Click
+        ' Each button shows the page for the panel it sits in.
+        Dim page As String = "Density_Help_Page"
+        If sender Is tmpHlpBtn Then page = "Temperature"
+        If sender Is Button5 Then page = "Pressure"
+        If sender Is Button7 Then page = "Head"
+        HelpForm.ShowHelp(page)
+        HelpForm.Show()
+    End Sub
+    Private Sub TesterInfoPnl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TesterInfoPnl.Click, TestSN.Click, CertNo.Click, CertDate.Click, PressRange.Click, dueLbl.Click, Label6.Click, Label14.Click, Label19.Click, Label25.Click, Label34.Click
+        TesterInfo.ShowDialog(Me) 'details of the selected reference
+    End Sub
+    Private Sub PressureForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        ' The conditions PressureForm_Load restores at the next start.
+        Dim doc As XDocument = XDocument.Load(calvetoFilePath)
+        doc.Root.Elements("savedOnExit").Remove()
+        doc.Root.Add(New XElement("savedOnExit",
+                                  New XElement("pist", cboModelRange.SelectedIndex),
+                                  New XElement("split", Splitter1.SplitPosition),
+                                  New XElement("regime", TargetContrlPnl.SelectedTab.Name),
+                                  New XElement("ws", cboWeightSet.SelectedIndex),
+                                  New XElement("ambTemp", CStr(TP.Temperature)),
+                                  New XElement("ambTempU", CStr(TP.TempUnc)),
+                                  New XElement("grav", CStr(TP.Gravity)),
+                                  New XElement("gravU", CStr(TP.GravityUnc)),
+                                  New XElement("head", CStr(TP.Head)),
+                                  New XElement("headU", CStr(TP.HeadUnc)),
+                                  New XElement("hideObselete", hideObs.Checked)))
+        doc.Save(calvetoFilePath)
     End Sub
     Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
         Process.Start("www.vendor.example") 'opens website in default browser
@@ -120,10 +150,10 @@ Partial Public Class PressureForm
                     Else
                         CopyRow("Target Pressure") = TP.Target
                     End If
-                    CopyRow("Calculated Pressure (Rising)") = NumStr(TP.Pressure, 6)
+                    CopyRow("Calculated Pressure") = NumStr(TP.Pressure, 6)
                     CopyRow("Ref. Uncertainty") = NumStr(TP.Uncertainty, 2)
                     CopyRow("Corr. Uncertainty") = NumStr(getCorrectionUncertainty(TP), 2)
-                    CopyRow("Units") = lblUnits.Text
+                    CopyRow("Test Units") = lblUnits.Text
                     CopyRow("Conversion Factor") = TP.UnitFactor
                     CopyRow("Weights Loaded") = TP.currentWS().Code
                     CopyRow("Trim Mass (g)") = TP.TrimMass
@@ -137,9 +167,9 @@ Partial Public Class PressureForm
                     CopyRow("Weight Set") = cboWeightSet.SelectedItem.ToString()
                     CopyRow("Certificate") = getSelectedDWT.CertNo
                     CopyRow("Test Medium") = cboFluid.Text
-                    ' Instrument fields are copied only from the IntrPnl tab. Other tabs write 0
-                    ' or N/A so every column is filled.
-                    If TargetContrlPnl.SelectedTab.Name = "IntrPnl" Then
+                    ' Instrument fields are copied only when instrument details are given.
+                    ' Otherwise 0 or N/A is written so every column is filled.
+                    If IUTInfoProvided Then
                         CopyRow("Repeatability") = txtRepeatability.Text
                         CopyRow("Instr. Type") = cboGaugeIndicator.Text
                         CopyRow("Resolution") = txtResolution.Text

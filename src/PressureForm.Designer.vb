@@ -1274,6 +1274,7 @@ Partial Class PressureForm
         Me.txtResolution.Location = New System.Drawing.Point(104, 59)
         Me.txtResolution.Name = "txtResolution"
         Me.txtResolution.Size = New System.Drawing.Size(80, 20)
+        Me.txtResolution.Text = "0"
         '
         'Label40
         '
@@ -1287,6 +1288,7 @@ Partial Class PressureForm
         Me.txtRepeatability.Location = New System.Drawing.Point(104, 85)
         Me.txtRepeatability.Name = "txtRepeatability"
         Me.txtRepeatability.Size = New System.Drawing.Size(80, 20)
+        Me.txtRepeatability.Text = "0"
         '
         'Label43
         '
@@ -1479,6 +1481,7 @@ Partial Class PressureForm
         Me.digResTB.Location = New System.Drawing.Point(104, 59)
         Me.digResTB.Name = "digResTB"
         Me.digResTB.Size = New System.Drawing.Size(80, 20)
+        Me.digResTB.Text = "0"
         '
         'Label72
         '
@@ -1492,6 +1495,7 @@ Partial Class PressureForm
         Me.digRepTB.Location = New System.Drawing.Point(104, 85)
         Me.digRepTB.Name = "digRepTB"
         Me.digRepTB.Size = New System.Drawing.Size(80, 20)
+        Me.digRepTB.Text = "0"
         '
         'pnlResult
         '
@@ -1992,6 +1996,7 @@ Partial Class PressureForm
         Me.PerformLayout()
 
     End Sub
+
 
 
     Friend WithEvents pnlPiston As System.Windows.Forms.Panel

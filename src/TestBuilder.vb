@@ -102,9 +102,9 @@ Public Class TestBuilder
 
     ''' <summary>
     ''' Handles both adds and removes, so the count label and the empty-grid notice follow every
-    ''' change.
+    ''' change. Mono raises no RowsAdded for rows added to the bound table, only RowStateChanged.
     ''' </summary>
-    Private Sub testGrid_RowsRemoved(sender As Object, e As EventArgs) Handles testGrid.RowsAdded, testGrid.RowsRemoved
+    Private Sub testGrid_RowsRemoved(sender As Object, e As EventArgs) Handles testGrid.RowsAdded, testGrid.RowsRemoved, testGrid.RowStateChanged
         PressureForm.TBmemoryLbl.Text = testGrid.Rows.Count
 
         If testGrid.Rows.Count > 0 Then

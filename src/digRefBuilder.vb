@@ -524,7 +524,7 @@ Public Class digRefBuilder
             Next
 
             'write value for the security key string
-            hashElement.InnerText = MakeDesHash(certLbl.Text & snLbl.Text & Math.Sqrt(points).ToString, "YOUR_HASH_KEY")
+            hashElement.InnerText = MakeDesHash(certLbl.Text & snLbl.Text & Math.Sqrt(points).ToString, "CHANGEME")
 
             'save the updated calveto file
             calvetoFile2.Save(PressureForm.calvetoFilePath)

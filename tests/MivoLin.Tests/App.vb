@@ -11,7 +11,7 @@ Public NotInheritable Class App
     Public Shared ReadOnly ConfigDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "mivolin-tests-" & Process.GetCurrentProcess().Id)
     Public Shared ReadOnly DataDir As String = IO.Path.Combine(ConfigDir, "MivoLin")
     Public Shared ReadOnly DataFile As String = IO.Path.Combine(DataDir, "APLdata.aplx")
-    ''' <summary>Captions and texts of the dialogs no test expected; they are cancelled.</summary>
+    ''' <summary>Captions and texts of the dialogs no test expected; they are cancelled and fail the test.</summary>
     Public Shared ReadOnly Unexpected As New List(Of String)
     Private Shared ReadOnly work As New BlockingCollection(Of Action)
     Private Shared ReadOnly answers As New Queue(Of Action(Of Form))
@@ -29,7 +29,10 @@ Public NotInheritable Class App
         t.Start()
     End Sub
 
-    ''' <summary>Runs the action on the UI thread and waits for it; its exception fails the test.</summary>
+    ''' <summary>
+    ''' Runs the action on the UI thread and waits for it. Its exception, a dialog no test expected
+    ''' and an expected dialog that never opened fail the test.
+    ''' </summary>
     Public Shared Sub Run(action As Action)
         Dim failure As Exception = Nothing
         Using done As New ManualResetEventSlim
@@ -43,6 +46,8 @@ Public NotInheritable Class App
                              Unexpected.Clear()
                              answers.Clear()
                              action()
+                             If Unexpected.Count > 0 Then Throw New Exception("Unexpected dialogs: " & String.Join(" | ", Unexpected))
+                             If answers.Count > 0 Then Throw New Exception(answers.Count & " expected dialog(s) did not open")
                          Catch ex As Exception
                              failure = ex
                          Finally
@@ -87,15 +92,36 @@ Public NotInheritable Class App
         If IO.Directory.Exists(DataDir) Then IO.Directory.Delete(DataDir, True)
     End Sub
 
-    ''' <summary>A data file holding the demo testers of the program's standard data.</summary>
+    ''' <summary>A data folder as the first start makes it, whose file holds the demo testers of the standard data.</summary>
     Public Shared Sub WriteDemoDataFile(ParamArray extra As XElement())
         FreshDataFolder()
-        IO.Directory.CreateDirectory(DataDir)
+        For Each folder In {"Inbox", "Processed", "Failed"}
+            IO.Directory.CreateDirectory(IO.Path.Combine(DataDir, folder))
+        Next
         Dim standard = XDocument.Parse(Global.MivoLin.My.Resources.Resources.standard)
         Dim data As New XDocument(New XElement("aplxdata", New XElement("installdate", Today.ToString("yyyy-MM-dd")),
                                                standard.Root.Elements("pressurebalance"), extra))
         data.Save(DataFile)
     End Sub
+
+    ''' <summary>Raises a control's event as a user's action does, through its protected On... method.</summary>
+    Public Shared Sub Raise(target As Control, onMethod As String, Optional args As EventArgs = Nothing)
+        target.GetType().GetMethod(onMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing,
+                                   {If(args, EventArgs.Empty).GetType()}, Nothing).Invoke(target, {If(args, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>A digital reference in kPa, 0 to 1000, calibrated at 0 and 1000 kPa.</summary>
+    Public Shared Function DigitalReference() As XElement
+        Dim points = From p In {"rising,0,0.1", "falling,0,0.2", "rising,1000,0.3", "falling,1000,0.4"}
+                     Let v = p.Split(","c)
+                     Select New XElement("point", New XElement("direction", v(0)), New XElement("nomP", v(1)),
+                                         New XElement("corr", v(2)), New XElement("unc", "0.05"), New XElement("drift", "0.01"))
+        Return New XElement("digitalref", New XElement("manufacturer", "Test"), New XElement("model", "DR-1"), New XElement("sn", "D-1"),
+                            New XElement("certNo", "DIG-1"), New XElement("certDate", "2024-01-10"), New XElement("dueDate", "2099-01-10"),
+                            New XElement("reference", "Connection Port"), New XElement("tempCoeff", "0.001"), New XElement("fluid", "Nitrogen"),
+                            New XElement("minP", "0"), New XElement("maxP", "1000"), New XElement("unit", "kPa"), New XElement("resolution", "0.01"),
+                            New XElement("caltemp", "20"), New XElement("convfactor", "1"), New XElement("calpoints", points))
+    End Function
 
     ''' <summary>Starts the main window as the program does: the default instance, shown.</summary>
     Public Shared Function StartMainForm() As Global.MivoLin.PressureForm

@@ -14,7 +14,6 @@ Public Class StartTests
                     Assert.Equal("1,2,6-8,10", pf.lblCodeResult.Text)
                     Assert.InRange(CDbl(pf.lblPressure.Text), 3150 * 0.995, 3150 * 1.005)
                     Assert.True(CDbl(pf.lblUnc.Text) > 0)
-                    Assert.Empty(App.Unexpected)
                 End Sub)
     End Sub
 

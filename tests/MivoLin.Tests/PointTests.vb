@@ -1,0 +1,86 @@
+Public Class PointTests
+
+    <Fact>
+    Public Sub AddPointPutsTheDeadWeightPointIntoTestBuilder()
+        App.Run(Sub()
+                    App.WriteDemoDataFile()
+                    Dim pf = App.StartMainForm()
+                    pf.txtTarget.Text = "3150"
+                    pf.ReCalcForm()
+                    pf.AddPoint.PerformClick()
+                    Dim row = pf.testPoints.Rows(0)
+                    Assert.Equal("3150", row("Target Pressure"))
+                    Assert.Equal("1,2,6-8,10", row("Weights Loaded"))
+                    Assert.Equal("kPa", row("Test Units"))
+                    Assert.Equal("N/A", row("Instr. Type"))
+                    Assert.True(Global.MivoLin.My.MyProject.Forms.TestBuilder.Visible)
+                    Assert.Equal("1", pf.TBmemoryLbl.Text)
+                    ' a target the weights can't reach raises an alarm and adds nothing
+                    pf.txtTarget.Text = "9000"
+                    pf.ReCalcForm()
+                    pf.AddPoint.PerformClick()
+                    Assert.Equal(1, pf.testPoints.Rows.Count)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddPointPutsTheDigitalPointWithBothDisplaysIntoTestBuilder()
+        App.Run(Sub()
+                    App.WriteDemoDataFile(App.DigitalReference())
+                    Dim pf = App.StartMainForm()
+                    pf.cboModelRange.SelectedIndex = 2
+                    pf.TargetContrlPnl.SelectedTab = pf.TruePressTab
+                    pf.digTargTB.Text = "500"
+                    pf.ReCalcForm()
+                    pf.AddPoint.PerformClick()
+                    Dim row = pf.testPoints.Rows(0)
+                    ' the display reads the true pressure less the interpolated correction of each direction
+                    Assert.Equal(499.8D, row("Dig. Ref. Display (Rising)"))
+                    Assert.Equal(499.7D, row("Dig. Ref. Display (Falling)"))
+                    Assert.Equal("kPa", row("Dig. Ref. Units"))
+                    Assert.Equal("DIG-1", row("Certificate"))
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ListsWithAZeroTargetOrOnADigitalReferenceAreBuilt()
+        App.Run(Sub()
+                    App.WriteDemoDataFile(App.DigitalReference())
+                    Dim pf = App.StartMainForm()
+                    pf.snglmultiBtn.PerformClick()
+                    pf.pointsList.Rows.Add("0")
+                    pf.pointsList.Rows.Add("3150")
+                    pf.Button10.PerformClick()
+                    Assert.Equal(2, pf.testPoints.Rows.Count)
+                    Assert.Equal(0D, pf.testPoints.Rows(0)("Calculated Pressure"))
+                    pf.cboModelRange.SelectedIndex = 2
+                    pf.TargetContrlPnl.SelectedTab = pf.TruePressTab
+                    pf.pointsList.Rows.Clear()
+                    pf.pointsList.Rows.Add("1000")
+                    pf.Button10.PerformClick()
+                    Dim row = pf.testPoints.Rows(2)
+                    Assert.Equal(999.7D, row("Dig. Ref. Display (Rising)"))
+                    Assert.Equal(999.6D, row("Dig. Ref. Display (Falling)"))
+                    Assert.Equal(3, Global.MivoLin.My.MyProject.Forms.TestBuilder.testGrid.Rows.Count)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CtrlCCopiesThePointAsOneTabSeparatedRow()
+        App.Run(Sub()
+                    App.WriteDemoDataFile()
+                    Dim pf = App.StartMainForm()
+                    pf.txtTarget.Text = "3150"
+                    pf.ReCalcForm()
+                    Clipboard.Clear()
+                    App.Raise(pf, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.C))
+                    Dim cells = Clipboard.GetText().Split(ControlChars.Tab)
+                    Assert.Equal(pf.testPoints.Columns.Count + 1, cells.Length)
+                    Assert.Equal("3150", cells(0))
+                    Assert.Equal(pf.lblPressure.Text, cells(1))
+                    Assert.Equal("kPa", cells(pf.testPoints.Columns("Test Units").Ordinal))
+                    Assert.Equal("1,2,6-8,10", cells(pf.testPoints.Columns("Weights Loaded").Ordinal))
+                End Sub)
+    End Sub
+
+End Class
