@@ -428,6 +428,11 @@ txtResolution.KeyPress, txtTolerance.KeyPress
             AddPoint.Enabled = True
             snglmultiBtn.Text = "Switch to MultiPoint Mode"
         End If
+        ' Mono keeps the selected index when pages are swapped and leaves the page shown that was
+        ' there before, so only the selected page is shown here.
+        For Each page As Control In TargetContrlPnl.TabPages
+            page.Visible = page Is TargetContrlPnl.SelectedTab
+        Next
     End Sub
 #End Region
 End Class

@@ -104,6 +104,7 @@ Partial Class PressureForm
         Me.ShowTable = New System.Windows.Forms.Button()
         Me.ResetTB = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
+        Me.snglmultiBtn = New System.Windows.Forms.Button()
         Me.Splitter1 = New System.Windows.Forms.Splitter()
         Me.Panel5 = New System.Windows.Forms.Panel()
         Me.TargetContrlPnl = New System.Windows.Forms.TabControl()
@@ -123,7 +124,6 @@ Partial Class PressureForm
         Me.Button4 = New System.Windows.Forms.Button()
         Me.chkTrimMasses2 = New System.Windows.Forms.CheckBox()
         Me.lblInverted = New System.Windows.Forms.Label()
-        Me.snglmultiBtn = New System.Windows.Forms.Button()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.WeightStackPnl = New System.Windows.Forms.TabPage()
         Me.lblWSC = New System.Windows.Forms.Label()
@@ -859,6 +859,7 @@ Partial Class PressureForm
         '
         'tbPanel
         '
+        Me.tbPanel.Controls.Add(Me.snglmultiBtn)
         Me.tbPanel.Controls.Add(Me.Button2)
         Me.tbPanel.Controls.Add(Me.ResetTB)
         Me.tbPanel.Controls.Add(Me.ShowTable)
@@ -870,7 +871,7 @@ Partial Class PressureForm
         Me.tbPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.tbPanel.Location = New System.Drawing.Point(3, 463)
         Me.tbPanel.Name = "tbPanel"
-        Me.tbPanel.Size = New System.Drawing.Size(322, 104)
+        Me.tbPanel.Size = New System.Drawing.Size(322, 132)
         '
         'Label28
         '
@@ -934,6 +935,14 @@ Partial Class PressureForm
         Me.Button2.Text = "?"
         Me.Button2.UseVisualStyleBackColor = True
         '
+        'snglmultiBtn
+        '
+        Me.snglmultiBtn.Location = New System.Drawing.Point(4, 102)
+        Me.snglmultiBtn.Name = "snglmultiBtn"
+        Me.snglmultiBtn.Size = New System.Drawing.Size(284, 25)
+        Me.snglmultiBtn.Text = "Switch to MultiPoint Mode"
+        Me.snglmultiBtn.UseVisualStyleBackColor = True
+        '
         'Splitter1
         '
         Me.Splitter1.Location = New System.Drawing.Point(330, 24)
@@ -967,7 +976,6 @@ Partial Class PressureForm
         '
         Me.TargPressPnl.Controls.Add(Me.DwtIUTInfoPnl)
         Me.TargPressPnl.Controls.Add(Me.Panel3)
-        Me.TargPressPnl.Controls.Add(Me.snglmultiBtn)
         Me.TargPressPnl.Controls.Add(Me.lblInverted)
         Me.TargPressPnl.Controls.Add(Me.chkTrimMasses2)
         Me.TargPressPnl.Controls.Add(Me.Button4)
@@ -1109,19 +1117,12 @@ Partial Class PressureForm
         Me.lblInverted.Text = "Inverted (vacuum) pressure"
         Me.lblInverted.Visible = False
         '
-        'snglmultiBtn
-        '
-        Me.snglmultiBtn.Location = New System.Drawing.Point(6, 108)
-        Me.snglmultiBtn.Name = "snglmultiBtn"
-        Me.snglmultiBtn.Size = New System.Drawing.Size(200, 25)
-        Me.snglmultiBtn.Text = "Switch to MultiPoint Mode"
-        Me.snglmultiBtn.UseVisualStyleBackColor = True
-        '
         'Panel3
         '
         Me.Panel3.Location = New System.Drawing.Point(4, 140)
         Me.Panel3.Name = "Panel3"
         Me.Panel3.Size = New System.Drawing.Size(328, 30)
+        Me.Panel3.Visible = False
         '
         'WeightStackPnl
         '
@@ -1176,6 +1177,7 @@ Partial Class PressureForm
         Me.Panel10.Location = New System.Drawing.Point(4, 140)
         Me.Panel10.Name = "Panel10"
         Me.Panel10.Size = New System.Drawing.Size(328, 30)
+        Me.Panel10.Visible = False
         '
         'DigRefTab
         '
@@ -1996,6 +1998,8 @@ Partial Class PressureForm
         Me.PerformLayout()
 
     End Sub
+
+
 
 
 

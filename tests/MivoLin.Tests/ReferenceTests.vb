@@ -23,6 +23,26 @@ Public Class ReferenceTests
     End Sub
 
     <Fact>
+    Public Sub SwitchingBetweenReferenceKindsShowsTheirOwnPages()
+        App.Run(Sub()
+                    App.WriteDemoDataFile(App.DigitalReference())
+                    Dim pf = App.StartMainForm()
+                    pf.cboModelRange.SelectedIndex = 2
+                    pf.Close()
+                    pf.Dispose()
+                    pf = App.StartMainForm()
+                    Assert.Equal(2, pf.cboModelRange.SelectedIndex)
+                    Assert.Equal({"TruePressTab", "DigRefTab"}, pf.TargetContrlPnl.TabPages.Cast(Of TabPage).Select(Function(t) t.Name))
+                    Assert.True(pf.digTargTB.Visible)
+                    Assert.Equal("Nitrogen", pf.cboFluid.Text)
+                    pf.cboModelRange.SelectedIndex = 0
+                    Assert.Equal({"TargPressPnl", "WeightStackPnl"}, pf.TargetContrlPnl.TabPages.Cast(Of TabPage).Select(Function(t) t.Name))
+                    Assert.True(pf.txtTarget.Visible)
+                    Assert.True(pf.DwtIUTInfoPnl.Visible)
+                End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ObsoleteTestersHideAndTheSelectionStays()
         App.Run(Sub()
                     App.WriteDemoDataFile(DemoTester("OLD-1 OBSOLETE"))
