@@ -535,8 +535,8 @@ Public Class digRefBuilder
             'update the pressures list
             PressureForm.updatePistonList()
 
-            'clean up and close
-            Me.Dispose()
+            'clean up and close (closing disposes the form; disposing it before Close leaves the
+            'calling dialog disabled under Mono)
             Me.Close()
 
         Catch ex As Exception
