@@ -46,32 +46,39 @@ Public Class TesterTests
         App.Run(Sub()
                     App.WriteDemoDataFile()
                     Dim pf = App.StartMainForm()
-                    Dim wizard = Global.MivoLin.My.MyProject.Forms.digRefBuilder
-                    wizard.Show()
-                    wizard.manuTB.Text = "Acme"
-                    wizard.modelTB.Text = "DPG-2"
-                    wizard.snTB.Text = "A-22"
-                    wizard.fluidCbo.Text = "Nitrogen"
-                    wizard.unitsCbo.SelectedItem = "bar"
-                    wizard.minPTB.Text = "0"
-                    wizard.maxPTB.Text = "20"
-                    wizard.resCbo.Text = "0.001"
-                    wizard.refLvlTB.Text = "Connection Port"
-                    wizard.TabControl1.SelectedIndex = 1
-                    wizard.certTB.Text = "DPG-CAL-1"
-                    wizard.dateCbo.Value = Today.AddDays(-10)
-                    wizard.calTempTB.Text = "20"
-                    wizard.tcTB.Text = "0.0001"
-                    For Each p In {"0", "20"}
-                        wizard.nomPTB.Text = p
-                        wizard.riseCorrTB.Text = "0.002"
-                        wizard.fallCorrTB.Text = "0.003"
-                        wizard.uncTB.Text = "0.004"
-                        wizard.driftTB.Text = "0.001"
-                        wizard.Button6.PerformClick()
-                    Next
-                    wizard.TabControl1.SelectedIndex = 2
-                    wizard.Button3.PerformClick()
+                    App.Expect(Sub(f)
+                                   Dim wizard = CType(f, Global.MivoLin.digRefBuilder)
+                                   wizard.manuTB.Text = "Acme"
+                                   wizard.modelTB.Text = "DPG-2"
+                                   wizard.snTB.Text = "A-22"
+                                   wizard.fluidCbo.Text = "Nitrogen"
+                                   wizard.unitsCbo.SelectedItem = "bar"
+                                   wizard.minPTB.Text = "0"
+                                   wizard.maxPTB.Text = "20"
+                                   wizard.resCbo.Text = "0.001"
+                                   wizard.refLvlTB.Text = "Connection Port"
+                                   wizard.TabControl1.SelectedIndex = 1
+                                   wizard.certTB.Text = "DPG-CAL-1"
+                                   wizard.dateCbo.Value = Today.AddDays(-10)
+                                   wizard.calTempTB.Text = "20"
+                                   wizard.tcTB.Text = "0.0001"
+                                   For Each p In {"0", "20"}
+                                       wizard.nomPTB.Text = p
+                                       wizard.riseCorrTB.Text = "0.002"
+                                       wizard.fallCorrTB.Text = "0.003"
+                                       wizard.uncTB.Text = "0.004"
+                                       wizard.driftTB.Text = "0.001"
+                                       wizard.Button6.PerformClick()
+                                   Next
+                                   wizard.TabControl1.SelectedIndex = 2
+                                   wizard.Button3.PerformClick()
+                               End Sub)
+                    ' the tester manager opens the wizard as a dialog, and is usable again after it
+                    Dim manager = Global.MivoLin.My.MyProject.Forms.testerManage
+                    manager.Show()
+                    manager.AddNewDigitalReferenceToolStripMenuItem.PerformClick()
+                    Assert.True(manager.Enabled)
+                    Assert.Equal(1, CType(manager.existingGrid.DataSource, DataTable).Select("[Make & Model] = 'Acme DPG-2'").Length)
                     Dim saved = XDocument.Load(App.DataFile).Root.Element("digitalref")
                     Assert.Equal(4, saved.Element("calpoints").Elements("point").Count)
                     Dim added = pf.cboModelRange.Items.Cast(Of Global.MivoLin.Module1.Range)().Single(Function(r) r.getIsDigital)
