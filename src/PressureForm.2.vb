@@ -33,6 +33,14 @@ Partial Public Class PressureForm
 
             End Try
         End If
+        ' Registration and trial: the program goes on only once registered or, within the trial,
+        ' registered later.
+        If (From r In XDocument.Load(calvetoFilePath).Descendants("regcompleted") Select r.Value).FirstOrDefault <> "true" Then
+            If prodRegistration.ShowDialog() <> DialogResult.OK OrElse
+                (From r In XDocument.Load(calvetoFilePath).Descendants("regcompleted") Select r.Value).FirstOrDefault = "false" Then
+                Environment.Exit(0)
+            End If
+        End If
         Dim lastPoint = From nm In XDocument.Load(calvetoFilePath).Descendants("savedOnExit")
                         Select pist = nm.Element("pist").Value,
                         split = nm.Element("split").Value,
@@ -192,7 +200,7 @@ Partial Public Class PressureForm
         Dim ReTurnV As Boolean = False
         Dim filePath = aplfileDir & "\calveto_messages.dat"
         Try
-            My.Computer.Network.DownloadFile("https://updates.gaugecal.example/MivoLin/calveto_messages.dat", filePath, "anonymous", "", False, 4000, True)
+            My.Computer.Network.DownloadFile(My.Settings.UpdateMessagesUrl, filePath, "anonymous", "", False, 4000, True)
             If checkIfXMLexists(filePath) Then
                 Dim query = From nm In XDocument.Load(filePath).Descendants("version") Where nm.Attribute("ID").Value = "2.0.4" 'new version goes here
                 If query(0) IsNot Nothing Then
@@ -204,7 +212,7 @@ Partial Public Class PressureForm
                         ReTurnV = True
                         If MsgBox(Split(query(0).Value, ":", -1, CompareMethod.Text).Last & vbCrLf & "Do you want to download and install the update now?", vbYesNo) = vbYes Then
                             Try
-                                My.Computer.Network.DownloadFile("https://www.gaugecal.example/MivoLin/MivoLin2Installer.exe", aplfileDir & "\CALVETO2download.exe", "anonymous", "", False, 20000, True)
+                                My.Computer.Network.DownloadFile(My.Settings.UpdateInstallerUrl, aplfileDir & "\CALVETO2download.exe", "anonymous", "", False, 20000, True)
                                 System.Diagnostics.Process.Start(aplfileDir & "\CALVETO2download.exe")
                                 Me.Close()
                             Catch

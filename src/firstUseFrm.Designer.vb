@@ -36,7 +36,7 @@ Partial Class firstUseFrm
         Me.welcomeLbl.Name = "welcomeLbl"
         Me.welcomeLbl.Size = New System.Drawing.Size(360, 64)
         Me.welcomeLbl.TabIndex = 4
-        Me.welcomeLbl.Text = "Welcome. No tester is loaded yet." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Load the demo data, import a data file, or add a" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "digital reference to begin."
+        Me.welcomeLbl.Text = "Welcome. No tester is loaded yet." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Load the demo data, import a data file, or add a" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "digital reference to begin."
         '
         'demoBtn
         '

@@ -85,6 +85,7 @@ Public Class prodRegistration
         Cursor.Current = Cursors.Default
         ' regcompleted is saved as "true" even when sending failed.
         saveRegistration(pingStatus)
+        Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
 
@@ -331,6 +332,7 @@ Public Class prodRegistration
             MsgBox(ex.Message)
         End Try
         ' The form closes even if the save failed.
+        Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
 End Class

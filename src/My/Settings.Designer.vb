@@ -41,6 +41,24 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://updates.gaugecal.example/MivoLin/calveto_messages.dat")>  _
+        Public ReadOnly Property UpdateMessagesUrl() As String
+            Get
+                Return CType(Me("UpdateMessagesUrl"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.gaugecal.example/MivoLin/MivoLin2Installer.exe")>  _
+        Public ReadOnly Property UpdateInstallerUrl() As String
+            Get
+                Return CType(Me("UpdateInstallerUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

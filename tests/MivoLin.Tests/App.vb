@@ -69,7 +69,17 @@ Public NotInheritable Class App
             If f.Modal AndAlso f.Visible AndAlso f.Tag IsNot "answered" Then
                 f.Tag = "answered"
                 If answers.Count > 0 Then
-                    answers.Dequeue()(f)
+                    ' Answered from the dialog's own message loop, so a dialog the answer opens is
+                    ' watched too; a failed assertion closes the dialog and fails the test.
+                    Dim answer = answers.Dequeue()
+                    f.BeginInvoke(Sub()
+                                      Try
+                                          answer(f)
+                                      Catch ex As Exception
+                                          Unexpected.Add("answer failed: " & ex.Message)
+                                          f.DialogResult = DialogResult.Cancel
+                                      End Try
+                                  End Sub)
                 Else
                     Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                     Unexpected.Add(f.Text & If(text Is Nothing, "", ": " & CStr(text.GetValue(f))))
@@ -84,15 +94,19 @@ Public NotInheritable Class App
         Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
     End Function
 
-    ''' <summary>Closes every form and empties the data folder.</summary>
+    ''' <summary>Disposes every form of the program, shown or hidden, and empties the data folder.</summary>
     Public Shared Sub FreshDataFolder()
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            f.Dispose()
+        Dim forms = Global.MivoLin.My.MyProject.Forms
+        For Each p In forms.GetType().GetProperties()
+            If GetType(Form).IsAssignableFrom(p.PropertyType) Then p.SetValue(forms, Nothing)
         Next
         If IO.Directory.Exists(DataDir) Then IO.Directory.Delete(DataDir, True)
     End Sub
 
-    ''' <summary>A data folder as the first start makes it, whose file holds the demo testers of the standard data.</summary>
+    ''' <summary>
+    ''' A data folder as the first start makes it, registered, whose file holds the demo testers of
+    ''' the standard data.
+    ''' </summary>
     Public Shared Sub WriteDemoDataFile(ParamArray extra As XElement())
         FreshDataFolder()
         For Each folder In {"Inbox", "Processed", "Failed"}
@@ -100,6 +114,7 @@ Public NotInheritable Class App
         Next
         Dim standard = XDocument.Parse(Global.MivoLin.My.Resources.Resources.standard)
         Dim data As New XDocument(New XElement("aplxdata", New XElement("installdate", Today.ToString("yyyy-MM-dd")),
+                                               New XElement("prodReg", New XElement("regcompleted", "true")),
                                                standard.Root.Elements("pressurebalance"), extra))
         data.Save(DataFile)
     End Sub
