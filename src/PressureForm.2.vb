@@ -284,6 +284,8 @@ Partial Public Class PressureForm
         Return conversions
     End Function
     Private Sub cboUnits_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboUnits.SelectedIndexChanged
+        ' Mono raises this when the selected unit is removed from the list, leaving none selected.
+        If cboUnits.SelectedItem Is Nothing Then Exit Sub
         Try
             Select Case cboUnits.SelectedItem.ToString
                 Case "More...."

@@ -458,7 +458,7 @@ Partial Public Class PressureForm
                 ' Matches every stored tester whose model equals the selection, ignoring case,
                 ' so all serial numbers of that model get the new fluid.
                 Dim offer = From TestPressure In doc.Descendants("pressurebalance") _
-                            Where LCase(TestPressure.Elements("model").Value) = LCase(cboModelRange.SelectedItem.ToString())
+                            Where LCase(TestPressure.Elements("model").Value) = LCase(getSelectedDWT.Model)
                 For Each testPressure In offer
                     ' Setting Value on the sequence writes only the first fluid descendant of
                     ' each tester.

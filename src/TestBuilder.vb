@@ -5,15 +5,16 @@ Public Class TestBuilder
 
     Public Sub DeleteRow() Handles DeleteSelectedPointToolStripMenuItem.Click
         If testGrid.SelectedCells.Count > 0 Then
+            ' The point is deleted from the bound table; Mono removes only the grid row otherwise.
             For Each row As DataGridViewRow In testGrid.SelectedRows
-                testGrid.Rows.Remove(row)
+                CType(row.DataBoundItem, DataRowView).Delete()
             Next
         End If
     End Sub
 
     Public Sub Reset() Handles ClearAllPointsToolStripMenuItem.Click
         While testGrid.Rows.Count <> 0
-            testGrid.Rows.RemoveAt(0)
+            CType(testGrid.Rows(0).DataBoundItem, DataRowView).Delete()
         End While
 
         PressureForm.TBmemoryLbl.Text = testGrid.Rows.Count

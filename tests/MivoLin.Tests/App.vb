@@ -15,6 +15,7 @@ Public NotInheritable Class App
     Public Shared ReadOnly Unexpected As New List(Of String)
     Private Shared ReadOnly work As New BlockingCollection(Of Action)
     Private Shared ReadOnly answers As New Queue(Of Action(Of Form))
+    Private Shared ReadOnly answered As New HashSet(Of Form)
     Private Shared watcher As System.Windows.Forms.Timer
 
     Shared Sub New()
@@ -54,7 +55,7 @@ Public NotInheritable Class App
                              done.Set()
                          End Try
                      End Sub)
-            If Not done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("UI thread blocked")
+            If Not done.Wait(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("UI thread blocked")
         End Using
         If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
     End Sub
@@ -66,8 +67,10 @@ Public NotInheritable Class App
 
     Private Shared Sub Watch(sender As Object, e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            If f.Modal AndAlso f.Visible AndAlso f.Tag IsNot "answered" Then
-                f.Tag = "answered"
+            If f.Modal AndAlso f.Visible AndAlso answered.Add(f) Then
+                ' A dialog shown again is answered again.
+                RemoveHandler f.VisibleChanged, AddressOf Forget
+                AddHandler f.VisibleChanged, AddressOf Forget
                 If answers.Count > 0 Then
                     ' Answered from the dialog's own message loop, so a dialog the answer opens is
                     ' watched too; a failed assertion closes the dialog and fails the test.
@@ -87,6 +90,16 @@ Public NotInheritable Class App
                 End If
             End If
         Next
+    End Sub
+
+    ''' <summary>Answers Mono's file dialog as a user does: types the path and presses Save or Open.</summary>
+    Public Shared Sub ChooseFile(f As Form, path As String)
+        f.Controls.OfType(Of ComboBox)().Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = path
+        f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+    End Sub
+
+    Private Shared Sub Forget(sender As Object, e As EventArgs)
+        If Not CType(sender, Form).Visible Then answered.Remove(CType(sender, Form))
     End Sub
 
     ''' <summary>The text of a message box (Mono keeps it in a private field).</summary>

@@ -83,4 +83,41 @@ Public Class PointTests
                 End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TestBuilderMovesDeletesCopiesAndClearsPoints()
+        App.Run(Sub()
+                    App.WriteDemoDataFile()
+                    Dim pf = App.StartMainForm()
+                    For Each target In {"3150", "1000"}
+                        pf.txtTarget.Text = target
+                        pf.ReCalcForm()
+                        pf.AddPoint.PerformClick()
+                    Next
+                    Dim tb = Global.MivoLin.My.MyProject.Forms.TestBuilder
+                    Dim targets = Function() pf.testPoints.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Target Pressure")))
+                    tb.testGrid.ClearSelection()
+                    tb.testGrid.Rows(0).Selected = True
+                    tb.MoveDownToolStripMenuItem.PerformClick()
+                    Assert.Equal({"1000", "3150"}, targets())
+                    ' columns chosen in the options are hidden and kept in the data file
+                    App.Expect(Sub(f)
+                                   Dim options = CType(f, Global.MivoLin.TBoptions)
+                                   CType(options.TBoptionsGrid.DataSource, DataTable).Select("[TestBuilder Headings] = 'Trim Mass (g)'")(0)(1) = False
+                                   options.OK_Button.PerformClick()
+                               End Sub)
+                    tb.ViewOptionsToolStripMenuItem.PerformClick()
+                    Assert.False(tb.testGrid.Columns("Trim Mass (g)").Visible)
+                    Assert.Equal("False", XDocument.Load(App.DataFile).Root.Element("TBoptions").Elements("column").Single(Function(c) c.<colName>.Value = "Trim Mass (g)").<colShow>.Value)
+                    tb.CopyToClipboardToolStripMenuItem.PerformClick()
+                    Assert.Contains("3150", Clipboard.GetText())
+                    tb.testGrid.ClearSelection()
+                    tb.testGrid.Rows(0).Selected = True
+                    tb.DeleteSelectedPointToolStripMenuItem.PerformClick()
+                    Assert.Equal({"3150"}, targets())
+                    tb.ClearAllPointsToolStripMenuItem.PerformClick()
+                    Assert.Empty(targets())
+                    Assert.Equal("Empty", pf.TBmemoryLbl.Text)
+                End Sub)
+    End Sub
+
 End Class
