@@ -289,7 +289,7 @@ Partial Class prodRegistration
         '
         Me.daysLeft.Location = New System.Drawing.Point(382, 439)
         Me.daysLeft.Name = "daysLeft"
-        Me.daysLeft.Size = New System.Drawing.Size(73, 41)
+        Me.daysLeft.Size = New System.Drawing.Size(73, 56)
         Me.daysLeft.TabIndex = 31
         '
         'prodRegistration
