@@ -35,11 +35,9 @@ Partial Public Class PressureForm
         End If
         ' Registration and trial: the program goes on only once registered or, within the trial,
         ' registered later.
-        If (From r In XDocument.Load(calvetoFilePath).Descendants("regcompleted") Select r.Value).FirstOrDefault <> "true" Then
-            If prodRegistration.ShowDialog() <> DialogResult.OK OrElse
-                (From r In XDocument.Load(calvetoFilePath).Descendants("regcompleted") Select r.Value).FirstOrDefault = "false" Then
-                Environment.Exit(0)
-            End If
+        Dim regCompleted = Function() (From r In XDocument.Load(calvetoFilePath).Descendants("regcompleted") Select r.Value).FirstOrDefault
+        If regCompleted() <> "true" Then
+            If prodRegistration.ShowDialog() <> DialogResult.OK OrElse regCompleted() = "false" Then Environment.Exit(0)
         End If
         Dim lastPoint = From nm In XDocument.Load(calvetoFilePath).Descendants("savedOnExit")
                         Select pist = nm.Element("pist").Value,

@@ -182,53 +182,53 @@ Partial Public Class PressureForm
     ''' pressure and the displays for both directions come from the caller.
     ''' </summary>
     Private Sub fillPointRow(newRow As DataRow, tempTP As TestPoint, calculatedPressureRising As Double, calculatedDisplayRising As Double, calculatedDisplayFalling As Double)
-            newRow("Target Pressure") = tempTP.Target
-            newRow("Ref. Uncertainty") = NumStr(tempTP.Uncertainty, 2)
-            newRow("Test Units") = cboUnits.Text
-            newRow("Conversion Factor") = tempTP.UnitFactor
-            If Not tempTP.PressRef.isDigital Then
-                ' Non-digital points fill only "Calculated Pressure"; a digital reference also
-                ' has its display for both directions.
-                newRow("Calculated Pressure") = NumStr(tempTP.Pressure, 6)
-                newRow("Weights Loaded") = tempTP.currentWS.Code
-                newRow("Trim Mass (g)") = tempTP.TrimMass
-                newRow("Gravity (m/s²)") = tempTP.Gravity
-                newRow("Gravity Uncert (m/s²)") = tempTP.GravityUnc
+        newRow("Target Pressure") = tempTP.Target
+        newRow("Ref. Uncertainty") = NumStr(tempTP.Uncertainty, 2)
+        newRow("Test Units") = cboUnits.Text
+        newRow("Conversion Factor") = tempTP.UnitFactor
+        If Not tempTP.PressRef.isDigital Then
+            ' Non-digital points fill only "Calculated Pressure"; a digital reference also
+            ' has its display for both directions.
+            newRow("Calculated Pressure") = NumStr(tempTP.Pressure, 6)
+            newRow("Weights Loaded") = tempTP.currentWS.Code
+            newRow("Trim Mass (g)") = tempTP.TrimMass
+            newRow("Gravity (m/s²)") = tempTP.Gravity
+            newRow("Gravity Uncert (m/s²)") = tempTP.GravityUnc
 
-            Else
-                newRow("Calculated Pressure") = calculatedPressureRising
-                newRow("Dig. Ref. Display (Rising)") = calculatedDisplayRising
-                newRow("Dig. Ref. Display (Falling)") = calculatedDisplayFalling
-                newRow("Dig. Ref. Units") = digUnits
-            End If
-            newRow("Temperature (ºC)") = tempTP.Temperature
-            newRow("Temperature Uncert (ºC)") = tempTP.TempUnc
-            newRow("Head (mm)") = tempTP.Head
-            newRow("Head Uncert (mm)") = tempTP.HeadUnc
+        Else
+            newRow("Calculated Pressure") = calculatedPressureRising
+            newRow("Dig. Ref. Display (Rising)") = calculatedDisplayRising
+            newRow("Dig. Ref. Display (Falling)") = calculatedDisplayFalling
+            newRow("Dig. Ref. Units") = digUnits
+        End If
+        newRow("Temperature (ºC)") = tempTP.Temperature
+        newRow("Temperature Uncert (ºC)") = tempTP.TempUnc
+        newRow("Head (mm)") = tempTP.Head
+        newRow("Head Uncert (mm)") = tempTP.HeadUnc
 
-            newRow("Reference") = cboModelRange.Text
-            newRow("Weight Set") = cboWeightSet.Text
-            newRow("Certificate") = getSelectedDWT.CertNo
-            newRow("Test Medium") = cboFluid.Text
-            If IUTInfoProvided Then
-                newRow("Corr. Uncertainty") = NumStr(getCorrectionUncertainty(tempTP), 2)
-                If tempTP.PressRef.isDigital Then
-                    newRow("Repeatability") = digRepTB.Text
-                    newRow("Instr. Type") = digInstType.Text
-                    newRow("Resolution") = digResTB.Text
-                    newRow("On/Off Nominal") = "On Nominal"
-                Else
-                    newRow("Repeatability") = txtRepeatability.Text
-                    newRow("Instr. Type") = cboGaugeIndicator.Text
-                    newRow("Resolution") = txtResolution.Text
-                    newRow("On/Off Nominal") = cboOnOffNominal.Text
-                End If
+        newRow("Reference") = cboModelRange.Text
+        newRow("Weight Set") = cboWeightSet.Text
+        newRow("Certificate") = getSelectedDWT.CertNo
+        newRow("Test Medium") = cboFluid.Text
+        If IUTInfoProvided Then
+            newRow("Corr. Uncertainty") = NumStr(getCorrectionUncertainty(tempTP), 2)
+            If tempTP.PressRef.isDigital Then
+                newRow("Repeatability") = digRepTB.Text
+                newRow("Instr. Type") = digInstType.Text
+                newRow("Resolution") = digResTB.Text
+                newRow("On/Off Nominal") = "On Nominal"
             Else
-                newRow("Repeatability") = 0
-                newRow("Instr. Type") = "N/A"
-                newRow("Resolution") = 0
-                newRow("On/Off Nominal") = "N/A"
+                newRow("Repeatability") = txtRepeatability.Text
+                newRow("Instr. Type") = cboGaugeIndicator.Text
+                newRow("Resolution") = txtResolution.Text
+                newRow("On/Off Nominal") = cboOnOffNominal.Text
             End If
+        Else
+            newRow("Repeatability") = 0
+            newRow("Instr. Type") = "N/A"
+            newRow("Resolution") = 0
+            newRow("On/Off Nominal") = "N/A"
+        End If
     End Sub
 
     ''' <summary>

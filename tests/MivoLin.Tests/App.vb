@@ -84,8 +84,7 @@ Public NotInheritable Class App
                                       End Try
                                   End Sub)
                 Else
-                    Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                    Unexpected.Add(f.Text & If(text Is Nothing, "", ": " & CStr(text.GetValue(f))))
+                    Unexpected.Add(f.Text & ": " & MessageText(f))
                     f.DialogResult = DialogResult.Cancel
                 End If
             End If
@@ -102,9 +101,10 @@ Public NotInheritable Class App
         If Not CType(sender, Form).Visible Then answered.Remove(CType(sender, Form))
     End Sub
 
-    ''' <summary>The text of a message box (Mono keeps it in a private field).</summary>
+    ''' <summary>The text of a message box (Mono keeps it in a private field); other forms have none.</summary>
     Public Shared Function MessageText(f As Form) As String
-        Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+        Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(text Is Nothing, "", CStr(text.GetValue(f)))
     End Function
 
     ''' <summary>Disposes every form of the program, shown or hidden, and empties the data folder.</summary>
