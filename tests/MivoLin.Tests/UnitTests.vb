@@ -25,4 +25,30 @@ Public Class UnitTests
                 End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ADigitalReferenceAsksWhichUnitItsDisplayShows()
+        App.Run(Sub()
+                    App.WriteDemoDataFile(App.DigitalReference())
+                    Dim pf = App.StartMainForm()
+                    pf.cboModelRange.SelectedIndex = 2
+                    Dim question = ""
+                    App.Expect(Sub(f)
+                                   question = CType(f, Global.MivoLin.frmDigitalUnits).msgLbl.Text
+                                   CType(f, Global.MivoLin.frmDigitalUnits).No_Button.PerformClick()
+                               End Sub)
+                    pf.cboUnits.SelectedItem = "bar"
+                    Assert.StartsWith("The digital reference is calibrated in kPa. Show its display in bar?", question)
+                    Assert.Equal("kPa", pf.digUnitslbl.Text)
+                    Assert.Equal("bar", pf.lblUnits.Text)
+                    App.Expect(Sub(f) CType(f, Global.MivoLin.frmDigitalUnits).Yes_Button.PerformClick())
+                    pf.cboUnits.SelectedItem = "psi"
+                    Assert.Equal("psi", pf.digUnitslbl.Text)
+                    Assert.Equal(6.894757293168, pf.TP.digUnitFactor, 9)
+                    App.Expect(Sub(f) CType(f, Global.MivoLin.frmDigitalUnits).Cancel_Button.PerformClick())
+                    pf.cboUnits.SelectedItem = "mbar"
+                    Assert.Equal("kPa", pf.cboUnits.SelectedItem)
+                    Assert.Equal("kPa", pf.digUnitslbl.Text)
+                End Sub)
+    End Sub
+
 End Class
