@@ -30,31 +30,7 @@ Partial Public Class PressureForm
                         tempTP = TP.Clone()
                         tempTP.Target = r.Cells(0).Value
                         If TP.PressRef.isDigital Then
-
-                            ' The selected tab only picks the second argument given to
-                            ' RecalcPoint. Both paths run the same rising-then-falling sequence.
-                            If TargetContrlPnl.SelectedTab Is TruePressTab Then
-                                ' Each RecalcPoint call overwrites Pressure and DigDisplay on the
-                                ' same object. The rising results must be read out before isRising
-                                ' is flipped for the falling pass.
-                                tempTP.isRising = True
-                                RecalcPoint(tempTP, 1)
-                                calculatedPressureRising = tempTP.Pressure
-                                calculatedDisplayRising = tempTP.DigDisplay
-                                tempTP.isRising = False
-                                RecalcPoint(tempTP, 1)
-                                Dim calculatedPressureFalling = tempTP.Pressure
-                                calculatedDisplayFalling = tempTP.DigDisplay
-                            Else
-                                tempTP.isRising = True
-                                RecalcPoint(tempTP, 0)
-                                calculatedPressureRising = tempTP.Pressure
-                                calculatedDisplayRising = tempTP.DigDisplay
-                                tempTP.isRising = False
-                                RecalcPoint(tempTP, 0)
-                                Dim calculatedPressureFalling = tempTP.Pressure
-                                calculatedDisplayFalling = tempTP.DigDisplay
-                            End If
+                            recalcBothDirections(tempTP, calculatedPressureRising, calculatedDisplayRising, calculatedDisplayFalling)
 
                         Else
                             ' When index 1 is selected with IUT info, the tolerance is resolution
@@ -178,6 +154,23 @@ Partial Public Class PressureForm
     End Sub
 
     ''' <summary>
+    ''' Works out a digital reference's point rising, then falling. Each RecalcPoint call overwrites
+    ''' Pressure and DigDisplay on the same object, so the rising results are read out before
+    ''' isRising is flipped; the point keeps the falling results.
+    ''' </summary>
+    Private Sub recalcBothDirections(tempTP As TestPoint, ByRef pressureRising As Double, ByRef displayRising As Double, ByRef displayFalling As Double)
+        ' The selected tab only picks the second argument given to RecalcPoint.
+        Dim findStack As Integer = If(TargetContrlPnl.SelectedTab Is TruePressTab, 1, 0)
+        tempTP.isRising = True
+        RecalcPoint(tempTP, findStack)
+        pressureRising = tempTP.Pressure
+        displayRising = tempTP.DigDisplay
+        tempTP.isRising = False
+        RecalcPoint(tempTP, findStack)
+        displayFalling = tempTP.DigDisplay
+    End Sub
+
+    ''' <summary>
     ''' Writes a calculated point into a row of testPoints' layout. For a digital reference the
     ''' pressure and the displays for both directions come from the caller.
     ''' </summary>
@@ -240,14 +233,8 @@ Partial Public Class PressureForm
         Dim displayRising, displayFalling As Double
         If TP.PressRef.isDigital Then
             ' A list point gets the reference display for both directions, so the shown point does too.
-            Dim tempTP As TestPoint = TP.Clone()
-            Dim findStack As Integer = If(TargetContrlPnl.SelectedTab Is TruePressTab, 1, 0)
-            tempTP.isRising = True
-            RecalcPoint(tempTP, findStack)
-            displayRising = tempTP.DigDisplay
-            tempTP.isRising = False
-            RecalcPoint(tempTP, findStack)
-            displayFalling = tempTP.DigDisplay
+            Dim pressureRising As Double
+            recalcBothDirections(TP.Clone(), pressureRising, displayRising, displayFalling)
         End If
         Dim newRow = testPoints.NewRow()
         fillPointRow(newRow, TP, TP.Pressure, displayRising, displayFalling)
