@@ -205,7 +205,7 @@ Partial Public Class PressureForm
             ' The reference uncertainty is halved to a standard uncertainty, combined in
             ' quadrature, then doubled. For example, 0.02 and 0.01 give 2·√(0.01² + 0.01²) ≈
             ' 0.0283.
-            uncertainty = 2 * Math.Sqrt(((ThisPoint.Uncertainty / 2) ^ 2 + repeatability ^ 2)) / ThisPoint.UnitFactor
+            uncertainty = 2 * Math.Sqrt(((ThisPoint.Uncertainty * ThisPoint.UnitFactor / 2) ^ 2 + repeatability ^ 2)) / ThisPoint.UnitFactor
 
         Else
             'hysteresis and repeatability must have the same units.

@@ -229,15 +229,20 @@ Partial Public Class PressureForm
     ''' references while hideObs is checked. The selected range stays selected where it is still listed.
     ''' </summary>
     Public Sub updatePistonList()
+        ' Every certificate of one tester lists with the same text, so the certificate is kept too.
         Dim selected As String = ""
-        If cboModelRange.SelectedItem IsNot Nothing Then selected = cboModelRange.SelectedItem.ToString
+        Dim selectedCert As String = ""
+        If cboModelRange.SelectedItem IsNot Nothing Then
+            selected = cboModelRange.SelectedItem.ToString
+            selectedCert = CType(cboModelRange.SelectedItem, Range).Parent.CertNo
+        End If
         loadUserReferences()
         cboModelRange.Items.Clear()
         For Each ref As PressureReference In ReferenceList
             If Not (hideObs.Checked AndAlso InStr(ref.CertNo, "OBSOLETE") > 0) Then
                 For Each r As Range In ref.getRanges
                     cboModelRange.Items.Add(r)
-                    If r.ToString = selected Then cboModelRange.SelectedItem = r
+                    If r.ToString = selected AndAlso ref.CertNo = selectedCert Then cboModelRange.SelectedItem = r
                 Next
             End If
         Next

@@ -371,7 +371,7 @@ Partial Public Class PressureForm
                 If newRoot.Count = 0 Then
                     Dim newXE = New XElement("units")
                     newFile.Root.Add(newXE)
-                    newRoot = From item In newFile.Descendants("units") Select item
+                    newRoot = From item In newFile.Root.Elements("units") Select item
                 End If
                 Dim found = False
                 For Each uc In units(0)

@@ -42,7 +42,7 @@ Partial Public Class PressureForm
         If sender Is Button5 Then page = "Pressure"
         If sender Is Button7 Then page = "Head"
         HelpForm.ShowHelp(page)
-        HelpForm.Show()
+        HelpForm.ShowDialog()
     End Sub
     Private Sub TesterInfoPnl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TesterInfoPnl.Click, TestSN.Click, CertNo.Click, CertDate.Click, PressRange.Click, dueLbl.Click, Label6.Click, Label14.Click, Label19.Click, Label25.Click, Label34.Click
         TesterInfo.ShowDialog(Me) 'details of the selected reference
@@ -144,41 +144,49 @@ Partial Public Class PressureForm
                     DGVData.Clear() 'create duplicate of datagrid, empty
                     Dim CopyRow = DGVData.NewRow()               'create new row for empty table/ same as in grid
 
-                    If TargetContrlPnl.SelectedTab Is WeightStackPnl Then 'add row data to datatable
-                        ' The weight stack tab has no target pressure.
-                        CopyRow("Target Pressure") = "-"
+                    If TP.PressRef.isDigital Then
+                        ' A digital reference has no weights or gravity, so its point is copied as
+                        ' Add Point writes it, with the reference display for both directions.
+                        Dim pressureRising, displayRising, displayFalling As Double
+                        recalcBothDirections(TP.Clone(), pressureRising, displayRising, displayFalling)
+                        fillPointRow(CopyRow, TP, TP.Pressure, displayRising, displayFalling)
                     Else
-                        CopyRow("Target Pressure") = TP.Target
-                    End If
-                    CopyRow("Calculated Pressure") = NumStr(TP.Pressure, 6)
-                    CopyRow("Ref. Uncertainty") = NumStr(TP.Uncertainty, 2)
-                    CopyRow("Corr. Uncertainty") = NumStr(getCorrectionUncertainty(TP), 2)
-                    CopyRow("Test Units") = lblUnits.Text
-                    CopyRow("Conversion Factor") = TP.UnitFactor
-                    CopyRow("Weights Loaded") = TP.currentWS().Code
-                    CopyRow("Trim Mass (g)") = TP.TrimMass
-                    CopyRow("Gravity (m/s²)") = TP.Gravity
-                    CopyRow("Gravity Uncert (m/s²)") = TP.GravityUnc
-                    CopyRow("Temperature (ºC)") = TP.Temperature
-                    CopyRow("Temperature Uncert (ºC)") = TP.TempUnc
-                    CopyRow("Head (mm)") = TP.Head
-                    CopyRow("Head Uncert (mm)") = TP.HeadUnc
-                    CopyRow("Reference") = cboModelRange.SelectedItem.ToString()
-                    CopyRow("Weight Set") = cboWeightSet.SelectedItem.ToString()
-                    CopyRow("Certificate") = getSelectedDWT.CertNo
-                    CopyRow("Test Medium") = cboFluid.Text
-                    ' Instrument fields are copied only when instrument details are given.
-                    ' Otherwise 0 or N/A is written so every column is filled.
-                    If IUTInfoProvided Then
-                        CopyRow("Repeatability") = txtRepeatability.Text
-                        CopyRow("Instr. Type") = cboGaugeIndicator.Text
-                        CopyRow("Resolution") = txtResolution.Text
-                        CopyRow("On/Off Nominal") = cboOnOffNominal.Text
-                    Else
-                        CopyRow("Repeatability") = 0
-                        CopyRow("Instr. Type") = "N/A"
-                        CopyRow("Resolution") = 0
-                        CopyRow("On/Off Nominal") = "N/A"
+                        If TargetContrlPnl.SelectedTab Is WeightStackPnl Then 'add row data to datatable
+                            ' The weight stack tab has no target pressure.
+                            CopyRow("Target Pressure") = "-"
+                        Else
+                            CopyRow("Target Pressure") = TP.Target
+                        End If
+                        CopyRow("Calculated Pressure") = NumStr(TP.Pressure, 6)
+                        CopyRow("Ref. Uncertainty") = NumStr(TP.Uncertainty, 2)
+                        CopyRow("Corr. Uncertainty") = NumStr(getCorrectionUncertainty(TP), 2)
+                        CopyRow("Test Units") = lblUnits.Text
+                        CopyRow("Conversion Factor") = TP.UnitFactor
+                        CopyRow("Weights Loaded") = TP.currentWS().Code
+                        CopyRow("Trim Mass (g)") = TP.TrimMass
+                        CopyRow("Gravity (m/s²)") = TP.Gravity
+                        CopyRow("Gravity Uncert (m/s²)") = TP.GravityUnc
+                        CopyRow("Temperature (ºC)") = TP.Temperature
+                        CopyRow("Temperature Uncert (ºC)") = TP.TempUnc
+                        CopyRow("Head (mm)") = TP.Head
+                        CopyRow("Head Uncert (mm)") = TP.HeadUnc
+                        CopyRow("Reference") = cboModelRange.SelectedItem.ToString()
+                        CopyRow("Weight Set") = cboWeightSet.SelectedItem.ToString()
+                        CopyRow("Certificate") = getSelectedDWT.CertNo
+                        CopyRow("Test Medium") = cboFluid.Text
+                        ' Instrument fields are copied only when instrument details are given.
+                        ' Otherwise 0 or N/A is written so every column is filled.
+                        If IUTInfoProvided Then
+                            CopyRow("Repeatability") = txtRepeatability.Text
+                            CopyRow("Instr. Type") = cboGaugeIndicator.Text
+                            CopyRow("Resolution") = txtResolution.Text
+                            CopyRow("On/Off Nominal") = cboOnOffNominal.Text
+                        Else
+                            CopyRow("Repeatability") = 0
+                            CopyRow("Instr. Type") = "N/A"
+                            CopyRow("Resolution") = 0
+                            CopyRow("On/Off Nominal") = "N/A"
+                        End If
                     End If
 
                     DGVData.Rows.Add(CopyRow)

@@ -409,7 +409,7 @@ Public Class digRefBuilder
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
 
         'define some arrays of the xml data fields
-        Dim itemElements As String() = New String() {"manufacturer", "model", "sn", "certNo", "certDate", "dueDate", "reference", "tempCoeff", "fluid", "minP", "maxP", "unit", "resolution", "caltemp", "notes"}
+        Dim itemElements As String() = New String() {"manufacturer", "model", "sn", "certNo", "certDate", "dueDate", "reference", "tempCoeff", "fluid", "minP", "maxP", "unit", "resolution", "caltemp", "convfactor", "notes"}
         Dim dataPElements As String() = New String() {"direction", "nomP", "corr", "unc", "drift"}
 
         Try
@@ -449,6 +449,8 @@ Public Class digRefBuilder
                     elem.InnerText = caltempLbl.Text
                 ElseIf elem.Name = "unit" Then
                     elem.InnerText = unitsCbo.Text
+                ElseIf elem.Name = "convfactor" Then
+                    elem.InnerText = PressureForm.Units(unitsCbo.Text).ToString
                 ElseIf elem.Name = "minP" Then
                     elem.InnerText = minPTB.Text
                 ElseIf elem.Name = "maxP" Then

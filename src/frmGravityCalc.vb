@@ -73,10 +73,10 @@ Public Class frmGravityCalc
 
         If Not (txtLatitude.Text = "" Or txtElevation.Text = "") Then
             If txtElevationUnc.Text = "" Then
-                txtElevation.Text = "0"
+                txtElevationUnc.Text = "0"
             End If
             If txtLatitudeUnc.Text = "" Then
-                txtLatitude.Text = "0"
+                txtLatitudeUnc.Text = "0"
             End If
 
             'Checks latitude is correct

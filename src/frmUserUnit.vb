@@ -148,6 +148,13 @@ Public Class frmUserUnit
         ' Removing the selected unit leaves no selection, so the combo falls back to its first
         ' item.
         If PressureForm.cboUnits.SelectedIndex < 0 Then PressureForm.cboUnits.SelectedIndex = 0
+        ' Mono raises SelectedIndexChanged for the removal of a unit listed before the selected one
+        ' while the removed unit is still selected, so the unit shown is selected again to be used.
+        Dim shown As String = PressureForm.cboUnits.Text
+        If PressureForm.Units.ContainsKey(shown) AndAlso PressureForm.lblUnits.Text <> shown Then
+            PressureForm.cboUnits.SelectedIndex = -1
+            PressureForm.cboUnits.SelectedItem = shown
+        End If
 
         'delete from file
         Dim xDoc As New XmlDocument

@@ -40,6 +40,18 @@ Public Class CalculationTests
                     Assert.Equal("+1.0", pf.IUTCorrection.Text)
                     ' 2 x root of (reference 0.62 / 2)² and (resolution 1 / 1.73)²
                     Assert.Equal("1.3", pf.IUTCorrUnc.Text)
+                    App.WriteDemoDataFile(App.DigitalReference())
+                    pf = App.StartMainForm()
+                    pf.cboModelRange.SelectedIndex = 2
+                    pf.TargetContrlPnl.SelectedTab = pf.TruePressTab
+                    App.Expect(Sub(f) CType(f, Global.MivoLin.frmDigitalUnits).No_Button.PerformClick())
+                    pf.cboUnits.SelectedItem = "bar"
+                    App.Raise(pf.Label24, "OnClick")
+                    pf.digResTB.Text = "0.00001"
+                    pf.digTargTB.Text = "5"
+                    pf.ReCalcForm()
+                    ' a resolution too fine to count leaves the reference's own ±0.00051 bar
+                    Assert.Equal("0.00051", pf.IUTCorrUnc.Text)
                 End Sub)
     End Sub
 
@@ -73,6 +85,9 @@ Public Class CalculationTests
                                    Dim calculator = CType(f, Global.MivoLin.frmGravityCalc)
                                    calculator.txtLatitude.Text = "45"
                                    calculator.txtElevation.Text = "100"
+                                   ' empty uncertainties count as 0
+                                   calculator.txtLatitudeUnc.Text = ""
+                                   calculator.txtElevationUnc.Text = ""
                                    calculator.Button1.PerformClick()
                                    calculator.btnOK.PerformClick()
                                End Sub)

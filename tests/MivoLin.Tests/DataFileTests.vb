@@ -103,7 +103,7 @@ Public Class DataFileTests
     End Sub
 
     <Fact>
-    Public Sub ExportsWriteTheReferenceDataAndTheUnitsApart()
+    Public Sub ExportsWriteTheReferenceDataAndTheUnitsApartAndUnitsImportBack()
         App.Run(Sub()
                     App.WriteDemoDataFile(New XElement("units", New XElement("unitconversion", New XAttribute("Unit", "hand (custom)"),
                                                                              New XElement("Unit", "hand"), New XElement("Factor", "2.5"))))
@@ -124,6 +124,14 @@ Public Class DataFileTests
                     Assert.Empty(exported.Elements("pressurebalance"))
                     Assert.Equal("hand (custom)", exported.Element("units").Element("unitconversion").@Unit)
                     Assert.Empty(exported.Elements("savedOnExit"))
+                    ' imported into a data file with no units of its own, they go to its root, not into a tester
+                    App.WriteDemoDataFile()
+                    pf = App.StartMainForm()
+                    App.Expect(Sub(f) App.ChooseFile(f, units))
+                    pf.CustomUnitsDataFileToolStripMenuItem.PerformClick()
+                    Dim data = XDocument.Load(App.DataFile).Root
+                    Assert.Equal("hand (custom)", data.Element("units").Element("unitconversion").@Unit)
+                    Assert.Equal("kPa", data.Element("pressurebalance").Element("weightset").Element("units").Value)
                 End Sub)
     End Sub
 

@@ -43,9 +43,14 @@ Public Class DialogTests
                         Assert.StartsWith("<", Global.MivoLin.My.Resources.Resources.ResourceManager.GetString(page).TrimStart())
                     Next
                     For Each button In {pf.tmpHlpBtn, pf.Button5, pf.Button7, pf.Button16}
-                        Global.MivoLin.My.MyProject.Forms.HelpForm = Nothing
+                        Dim shown = False
+                        App.Expect(Sub(f)
+                                       shown = TypeOf f Is Global.MivoLin.HelpForm
+                                       f.CancelButton.PerformClick()
+                                   End Sub)
                         button.PerformClick()
-                        Assert.True(Global.MivoLin.My.MyProject.Forms.HelpForm.Visible)
+                        Assert.True(shown)
+                        Assert.False(Global.MivoLin.My.MyProject.Forms.HelpForm.Visible)
                     Next
                 End Sub)
     End Sub

@@ -48,13 +48,15 @@ Public Class ReferenceTests
                     App.WriteDemoDataFile(DemoTester("OLD-1 OBSOLETE"))
                     Dim pf = App.StartMainForm()
                     Assert.Equal(3, pf.cboModelRange.Items.Count)
-                    pf.cboModelRange.SelectedIndex = 1
-                    Dim selected = pf.cboModelRange.SelectedItem.ToString()
+                    pf.cboModelRange.SelectedIndex = 0
                     pf.hideObs.Checked = True
                     Assert.Equal(2, pf.cboModelRange.Items.Count)
-                    Assert.Equal(selected, pf.cboModelRange.SelectedItem.ToString())
+                    Assert.Equal("DEMO-0001", pf.CertNo.Text)
                     Assert.DoesNotContain(pf.ReferenceList.Cast(Of Global.MivoLin.Module1.PressureReference)().
                                           Where(Function(r) r.CertNo.Contains("OBSOLETE") AndAlso pf.cboModelRange.Items.Contains(r.getRanges(1))), Function(r) True)
+                    ' the obsolete certificate of the same tester lists with the same text
+                    pf.hideObs.Checked = False
+                    Assert.Equal("DEMO-0001", pf.CertNo.Text)
                 End Sub)
     End Sub
 
