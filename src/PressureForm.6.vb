@@ -230,20 +230,27 @@ Partial Public Class PressureForm
     ''' </summary>
     Private Sub AddTable_Click(sender As Object, e As EventArgs) Handles AddPoint.Click
         If TP.Alarm1 <> "" Or TP.Alarm2 <> "" Then Exit Sub
+        Dim newRow = testPoints.NewRow()
+        fillShownPointRow(newRow)
+        testPoints.Rows.Add(newRow)
+        TestBuilder.testGrid.AutoGenerateColumns = True
+        TestBuilder.testGrid.DataSource = testPoints
+        TestBuilder.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the point shown into a row of testPoints' layout, as Add Point adds it.
+    ''' </summary>
+    Private Sub fillShownPointRow(newRow As DataRow)
         Dim displayRising, displayFalling As Double
         If TP.PressRef.isDigital Then
             ' A list point gets the reference display for both directions, so the shown point does too.
             Dim pressureRising As Double
             recalcBothDirections(TP.Clone(), pressureRising, displayRising, displayFalling)
         End If
-        Dim newRow = testPoints.NewRow()
         fillPointRow(newRow, TP, TP.Pressure, displayRising, displayFalling)
         ' The weight stack tab has no target pressure.
         If TargetContrlPnl.SelectedTab Is WeightStackPnl Then newRow("Target Pressure") = "-"
-        testPoints.Rows.Add(newRow)
-        TestBuilder.testGrid.AutoGenerateColumns = True
-        TestBuilder.testGrid.DataSource = testPoints
-        TestBuilder.Show()
     End Sub
 
     Private Sub ShowTable_Click(sender As Object, e As EventArgs) Handles ShowTable.Click

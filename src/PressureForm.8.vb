@@ -147,9 +147,7 @@ Partial Public Class PressureForm
                     If TP.PressRef.isDigital Then
                         ' A digital reference has no weights or gravity, so its point is copied as
                         ' Add Point writes it, with the reference display for both directions.
-                        Dim pressureRising, displayRising, displayFalling As Double
-                        recalcBothDirections(TP.Clone(), pressureRising, displayRising, displayFalling)
-                        fillPointRow(CopyRow, TP, TP.Pressure, displayRising, displayFalling)
+                        fillShownPointRow(CopyRow)
                     Else
                         If TargetContrlPnl.SelectedTab Is WeightStackPnl Then 'add row data to datatable
                             ' The weight stack tab has no target pressure.
