@@ -143,18 +143,17 @@ Public Class frmUserUnit
     Private Sub Delete(ByVal e As DataGridViewRow)
 
         'remove from units array, and remove from cboList
+        ' Mono, removing a unit listed before the selected one, raises SelectedIndexChanged for the
+        ' unit listed just before the selected one, so the selection is cleared for the removal and
+        ' then restored.
+        Dim selectedUnit As Object = PressureForm.cboUnits.SelectedItem
+        If PressureForm.cboUnits.Items.IndexOf(CStr(e.Cells("Unit Name").Value) + " (custom)") < PressureForm.cboUnits.SelectedIndex Then PressureForm.cboUnits.SelectedIndex = -1
         PressureForm.cboUnits.Items.Remove(CStr(e.Cells("Unit Name").Value) + " (custom)")
         PressureForm.Units.Remove(CStr(e.Cells("Unit Name").Value) + " (custom)")
+        If PressureForm.cboUnits.SelectedIndex < 0 Then PressureForm.cboUnits.SelectedItem = selectedUnit
         ' Removing the selected unit leaves no selection, so the combo falls back to its first
         ' item.
         If PressureForm.cboUnits.SelectedIndex < 0 Then PressureForm.cboUnits.SelectedIndex = 0
-        ' Mono raises SelectedIndexChanged for the removal of a unit listed before the selected one
-        ' while the removed unit is still selected, so the unit shown is selected again to be used.
-        Dim shown As String = PressureForm.cboUnits.Text
-        If PressureForm.Units.ContainsKey(shown) AndAlso PressureForm.lblUnits.Text <> shown Then
-            PressureForm.cboUnits.SelectedIndex = -1
-            PressureForm.cboUnits.SelectedItem = shown
-        End If
 
         'delete from file
         Dim xDoc As New XmlDocument
