@@ -91,6 +91,10 @@ Partial Public Class PressureForm
         updatePistonList()
         If lastPoint.Count > 0 Then 'load last point
             Try
+                ' pist is the index in the list as shown, so the hidden entries are hidden first.
+                If lastPoint(0).hideObselete <> "" Then
+                    hideObs.Checked = lastPoint(0).hideObselete
+                End If
                 cboModelRange.SelectedIndex = lastPoint(0).pist
                 cboWeightSet.SelectedIndex = CInt(lastPoint(0).ws)
                 If lastPoint(0).ambTemp <> "" Then
@@ -110,9 +114,6 @@ Partial Public Class PressureForm
                 End If
                 If lastPoint(0).headU <> "" Then
                     TP.HeadUnc = lastPoint(0).headU
-                End If
-                If lastPoint(0).hideObselete <> "" Then
-                    hideObs.Checked = lastPoint(0).hideObselete
                 End If
             Catch
                 TP.Temperature = 20

@@ -71,11 +71,11 @@ Partial Public Class PressureForm
                         End If
                         If DirAuto.Checked Then
                             ' Auto direction compares the previous TP.Target with the newly typed
-                            ' value, so it must run before TP.Target is overwritten below. An
-                            ' unchanged target leaves isRising as it was.
-                            If TP.Target < Val(digTargTB.Text) Then
+                            ' value in test-point units, so it must run before TP.Target is
+                            ' overwritten below. An unchanged target leaves isRising as it was.
+                            If TP.Target < Val(digTargTB.Text) / TP.UnitFactor * TP.digUnitFactor Then
                                 TP.isRising = True
-                            ElseIf TP.Target > Val(digTargTB.Text) Then
+                            ElseIf TP.Target > Val(digTargTB.Text) / TP.UnitFactor * TP.digUnitFactor Then
                                 TP.isRising = False
                             End If
                         End If

@@ -361,15 +361,16 @@ Partial Public Class PressureForm
             Label67.Visible = True
         End If
         ' A zero step means the first click only fills in a step and leaves the target unchanged.
-        ' The step is the current target, or else a tenth of the range maximum in display units.
-        ' Example: maxP 100 with convFactor and UnitFactor of 1 gives 10, shown with the decimals
+        ' The step is the current target, or else a tenth of the range maximum in the target box's
+        ' units: the display's on the Reference Display tab, the test units on the True Pressure tab.
+        ' Example: maxP 100 with convFactor and unit factor of 1 gives 10, shown with the decimals
         ' getNumberOfDecPlaces returns for digResolution.
         If Val(digStepTxt.Text) = 0 Then
             Dim ScreenFormat As String = "{0:N" & CustomFont.getNumberOfDecPlaces(digResolution) & "}"
             If Val(digTargTB.Text) <> 0 Then
                 digStepTxt.Text = digTargTB.Text
             Else
-                digStepTxt.Text = String.Format(ScreenFormat, TP.currentRange.maxP * TP.currentRange.convFactor / TP.UnitFactor / 10)
+                digStepTxt.Text = String.Format(ScreenFormat, TP.currentRange.maxP * TP.currentRange.convFactor / If(TargetContrlPnl.SelectedTab Is DigRefTab, TP.digUnitFactor, TP.UnitFactor) / 10)
             End If
         Else
             ' Val reads the text with a period as decimal point whatever the culture, stops at the
@@ -389,7 +390,7 @@ Partial Public Class PressureForm
             If Val(digTargTB.Text) <> 0 Then
                 digStepTxt.Text = digTargTB.Text
             Else
-                digStepTxt.Text = String.Format(ScreenFormat, TP.currentRange.maxP * TP.currentRange.convFactor / TP.UnitFactor / 10)
+                digStepTxt.Text = String.Format(ScreenFormat, TP.currentRange.maxP * TP.currentRange.convFactor / If(TargetContrlPnl.SelectedTab Is DigRefTab, TP.digUnitFactor, TP.UnitFactor) / 10)
             End If
         Else
             digTargTB.Text = Val(digTargTB.Text) - Val(digStepTxt.Text)

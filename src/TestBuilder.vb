@@ -106,7 +106,8 @@ Public Class TestBuilder
     ''' change. Mono raises no RowsAdded for rows added to the bound table, only RowStateChanged.
     ''' </summary>
     Private Sub testGrid_RowsRemoved(sender As Object, e As EventArgs) Handles testGrid.RowsAdded, testGrid.RowsRemoved, testGrid.RowStateChanged
-        PressureForm.TBmemoryLbl.Text = testGrid.Rows.Count
+        ' A closing window's grid removes its rows too; the count follows the points stored.
+        PressureForm.TBmemoryLbl.Text = PressureForm.testPoints.Rows.Count
 
         If testGrid.Rows.Count > 0 Then
             emptylbl.Visible = False

@@ -738,7 +738,7 @@ Partial Class digRefBuilder
         '
         Me.tcLbL.Location = New System.Drawing.Point(285, 23)
         Me.tcLbL.Name = "tcLbL"
-        Me.tcLbL.Size = New System.Drawing.Size(74, 13)
+        Me.tcLbL.Size = New System.Drawing.Size(74, 14)
         Me.tcLbL.TabIndex = 45
         Me.tcLbL.Text = "Temp"
         '
@@ -756,7 +756,7 @@ Partial Class digRefBuilder
         '
         Me.caltempLbl.Location = New System.Drawing.Point(83, 23)
         Me.caltempLbl.Name = "caltempLbl"
-        Me.caltempLbl.Size = New System.Drawing.Size(74, 13)
+        Me.caltempLbl.Size = New System.Drawing.Size(74, 14)
         Me.caltempLbl.TabIndex = 43
         Me.caltempLbl.Text = "Temp"
         '
@@ -774,7 +774,7 @@ Partial Class digRefBuilder
         '
         Me.dueLbl.Location = New System.Drawing.Point(388, 6)
         Me.dueLbl.Name = "dueLbl"
-        Me.dueLbl.Size = New System.Drawing.Size(74, 13)
+        Me.dueLbl.Size = New System.Drawing.Size(74, 14)
         Me.dueLbl.TabIndex = 41
         Me.dueLbl.Text = "Date"
         '
@@ -792,7 +792,7 @@ Partial Class digRefBuilder
         '
         Me.dateLbl.Location = New System.Drawing.Point(243, 6)
         Me.dateLbl.Name = "dateLbl"
-        Me.dateLbl.Size = New System.Drawing.Size(74, 13)
+        Me.dateLbl.Size = New System.Drawing.Size(74, 14)
         Me.dateLbl.TabIndex = 39
         Me.dateLbl.Text = "Date"
         '
@@ -810,7 +810,7 @@ Partial Class digRefBuilder
         '
         Me.certLbl.Location = New System.Drawing.Point(83, 6)
         Me.certLbl.Name = "certLbl"
-        Me.certLbl.Size = New System.Drawing.Size(103, 13)
+        Me.certLbl.Size = New System.Drawing.Size(103, 14)
         Me.certLbl.TabIndex = 37
         Me.certLbl.Text = "Certificate"
         '
@@ -894,7 +894,7 @@ Partial Class digRefBuilder
         '
         Me.rangeLbl.Location = New System.Drawing.Point(323, 25)
         Me.rangeLbl.Name = "rangeLbl"
-        Me.rangeLbl.Size = New System.Drawing.Size(134, 13)
+        Me.rangeLbl.Size = New System.Drawing.Size(134, 14)
         Me.rangeLbl.TabIndex = 42
         Me.rangeLbl.Text = "Pressure Range"
         '
@@ -902,7 +902,7 @@ Partial Class digRefBuilder
         '
         Me.resLbl.Location = New System.Drawing.Point(323, 42)
         Me.resLbl.Name = "resLbl"
-        Me.resLbl.Size = New System.Drawing.Size(133, 13)
+        Me.resLbl.Size = New System.Drawing.Size(133, 14)
         Me.resLbl.TabIndex = 41
         Me.resLbl.Text = "Max. Resolution"
         '
@@ -918,7 +918,7 @@ Partial Class digRefBuilder
         '
         Me.manuLbl.Location = New System.Drawing.Point(110, 25)
         Me.manuLbl.Name = "manuLbl"
-        Me.manuLbl.Size = New System.Drawing.Size(109, 13)
+        Me.manuLbl.Size = New System.Drawing.Size(109, 14)
         Me.manuLbl.TabIndex = 35
         Me.manuLbl.Text = "Manufacturer"
         '
@@ -926,7 +926,7 @@ Partial Class digRefBuilder
         '
         Me.modelLbl.Location = New System.Drawing.Point(110, 42)
         Me.modelLbl.Name = "modelLbl"
-        Me.modelLbl.Size = New System.Drawing.Size(109, 13)
+        Me.modelLbl.Size = New System.Drawing.Size(109, 14)
         Me.modelLbl.TabIndex = 36
         Me.modelLbl.Text = "Model"
         '
@@ -934,7 +934,7 @@ Partial Class digRefBuilder
         '
         Me.snLbl.Location = New System.Drawing.Point(110, 59)
         Me.snLbl.Name = "snLbl"
-        Me.snLbl.Size = New System.Drawing.Size(109, 13)
+        Me.snLbl.Size = New System.Drawing.Size(109, 14)
         Me.snLbl.TabIndex = 37
         Me.snLbl.Text = "Serial Number"
         '
@@ -942,7 +942,7 @@ Partial Class digRefBuilder
         '
         Me.mediumLbl.Location = New System.Drawing.Point(110, 76)
         Me.mediumLbl.Name = "mediumLbl"
-        Me.mediumLbl.Size = New System.Drawing.Size(109, 13)
+        Me.mediumLbl.Size = New System.Drawing.Size(109, 14)
         Me.mediumLbl.TabIndex = 39
         Me.mediumLbl.Text = "Default Test Medium"
         '

@@ -68,6 +68,23 @@ Public Class CalculationTests
                     pf.btnStepDown.PerformClick()
                     pf.btnStepDown.PerformClick()
                     Assert.Equal("3050", pf.txtTarget.Text)
+                    App.WriteDemoDataFile(App.DigitalReference())
+                    pf = App.StartMainForm()
+                    pf.cboModelRange.SelectedIndex = 2
+                    pf.TargetContrlPnl.SelectedTab = pf.DigRefTab
+                    App.Expect(Sub(f) CType(f, Global.MivoLin.frmDigitalUnits).No_Button.PerformClick())
+                    pf.cboUnits.SelectedItem = "bar"
+                    pf.digTargTB.Text = "0"
+                    pf.digStepUp.PerformClick()
+                    ' a tenth of the range in the display's kPa, not in the test's bar
+                    Assert.Equal("100.00", pf.digStepTxt.Text)
+                    pf.digStepUp.PerformClick()
+                    pf.digStepUp.PerformClick()
+                    Assert.True(pf.TP.isRising)
+                    ' automatic direction compares 2 bar with 100 kPa in one unit
+                    pf.Button15.PerformClick()
+                    Assert.Equal("100", pf.digTargTB.Text)
+                    Assert.False(pf.TP.isRising)
                 End Sub)
     End Sub
 
