@@ -8,6 +8,17 @@ Public Class CalculationTests
         Return pf
     End Function
 
+    ''' <summary>The kPa digital reference on the named tab, with the test units in bar and its display left in kPa.</summary>
+    Private Shared Function StartOnDigitalReferenceInBar(tab As String) As Global.MivoLin.PressureForm
+        App.WriteDemoDataFile(App.DigitalReference())
+        Dim pf = App.StartMainForm()
+        pf.cboModelRange.SelectedIndex = 2
+        pf.TargetContrlPnl.SelectedTab = pf.TargetContrlPnl.TabPages(tab)
+        App.Expect(Sub(f) CType(f, Global.MivoLin.frmDigitalUnits).No_Button.PerformClick())
+        pf.cboUnits.SelectedItem = "bar"
+        Return pf
+    End Function
+
     <Fact>
     Public Sub TheWeightStackGivesThePressureOfTheWeightsChosen()
         App.Run(Sub()
@@ -40,12 +51,7 @@ Public Class CalculationTests
                     Assert.Equal("+1.0", pf.IUTCorrection.Text)
                     ' 2 x root of (reference 0.62 / 2)² and (resolution 1 / 1.73)²
                     Assert.Equal("1.3", pf.IUTCorrUnc.Text)
-                    App.WriteDemoDataFile(App.DigitalReference())
-                    pf = App.StartMainForm()
-                    pf.cboModelRange.SelectedIndex = 2
-                    pf.TargetContrlPnl.SelectedTab = pf.TruePressTab
-                    App.Expect(Sub(f) CType(f, Global.MivoLin.frmDigitalUnits).No_Button.PerformClick())
-                    pf.cboUnits.SelectedItem = "bar"
+                    pf = StartOnDigitalReferenceInBar("TruePressTab")
                     App.Raise(pf.Label24, "OnClick")
                     pf.digResTB.Text = "0.00001"
                     pf.digTargTB.Text = "5"
@@ -68,12 +74,7 @@ Public Class CalculationTests
                     pf.btnStepDown.PerformClick()
                     pf.btnStepDown.PerformClick()
                     Assert.Equal("3050", pf.txtTarget.Text)
-                    App.WriteDemoDataFile(App.DigitalReference())
-                    pf = App.StartMainForm()
-                    pf.cboModelRange.SelectedIndex = 2
-                    pf.TargetContrlPnl.SelectedTab = pf.DigRefTab
-                    App.Expect(Sub(f) CType(f, Global.MivoLin.frmDigitalUnits).No_Button.PerformClick())
-                    pf.cboUnits.SelectedItem = "bar"
+                    pf = StartOnDigitalReferenceInBar("DigRefTab")
                     pf.digTargTB.Text = "0"
                     pf.digStepUp.PerformClick()
                     ' a tenth of the range in the display's kPa, not in the test's bar
