@@ -101,13 +101,20 @@ Public Class TestBuilder
         End If
     End Sub
 
+    Private Sub TestBuilder_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        ' The closing grid lets go of the points, so that under Mono the grid of a window opened
+        ' again follows their deletes and moves.
+        testGrid.DataSource = Nothing
+    End Sub
+
     ''' <summary>
     ''' Handles both adds and removes, so the count label and the empty-grid notice follow every
     ''' change. Mono raises no RowsAdded for rows added to the bound table, only RowStateChanged.
     ''' </summary>
     Private Sub testGrid_RowsRemoved(sender As Object, e As EventArgs) Handles testGrid.RowsAdded, testGrid.RowsRemoved, testGrid.RowStateChanged
-        ' A closing window's grid removes its rows too; the count follows the points stored.
-        PressureForm.TBmemoryLbl.Text = PressureForm.testPoints.Rows.Count
+        ' A closing window's grid removes its rows too; the count follows the points stored. The
+        ' view counts a deleted point at once, while the table still holds it during this event.
+        PressureForm.TBmemoryLbl.Text = PressureForm.testPoints.DefaultView.Count
 
         If testGrid.Rows.Count > 0 Then
             emptylbl.Visible = False

@@ -110,10 +110,16 @@ Public Class PointTests
                     Assert.Equal("False", XDocument.Load(App.DataFile).Root.Element("TBoptions").Elements("column").Single(Function(c) c.<colName>.Value = "Trim Mass (g)").<colShow>.Value)
                     tb.CopyToClipboardToolStripMenuItem.PerformClick()
                     Assert.Contains("3150", Clipboard.GetText())
+                    ' a window closed and opened again deletes from its grid and the count at once
+                    tb.Close()
+                    pf.ShowTable.PerformClick()
+                    tb = Global.MivoLin.My.MyProject.Forms.TestBuilder
                     tb.testGrid.ClearSelection()
                     tb.testGrid.Rows(0).Selected = True
                     tb.DeleteSelectedPointToolStripMenuItem.PerformClick()
                     Assert.Equal({"3150"}, targets())
+                    Assert.Equal(1, tb.testGrid.Rows.Count)
+                    Assert.Equal("1", pf.TBmemoryLbl.Text)
                     tb.ClearAllPointsToolStripMenuItem.PerformClick()
                     Assert.Empty(targets())
                     Assert.Equal("Empty", pf.TBmemoryLbl.Text)
