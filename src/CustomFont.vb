@@ -25,11 +25,10 @@ Module CustomFont
             _pfc = New PrivateFontCollection
 
             ' The font bytes are copied into unmanaged memory because AddMemoryFont takes a
-            ' pointer.
+            ' pointer. The collection reads that memory for as long as it is used, so it is kept.
             Dim memFont As IntPtr = Marshal.AllocCoTaskMem(My.Resources.Digital_dream_Narrow.Length)
             Marshal.Copy(My.Resources.Digital_dream_Narrow, 0, memFont, My.Resources.Digital_dream_Narrow.Length)
             _pfc.AddMemoryFont(memFont, My.Resources.Digital_dream_Narrow.Length)
-            Marshal.FreeCoTaskMem(memFont)
         Catch ex As Exception
         End Try
     End Sub

@@ -19,7 +19,10 @@ Public Class TBoptions
                 xheading.Value = drow(0).ToString
                 xcolumns.Add(xcolumn)
                 'show options in test selection grid
-                If drow(1) Then
+                If Not TestBuilder.testGrid.Columns.Contains(drow(0).ToString()) Then
+                    ' A saved heading that no grid column has any more is kept as it was.
+                    xshow.Value = drow(1).ToString
+                ElseIf drow(1) Then
                     TestBuilder.testGrid.Columns(drow(0).ToString()).Visible = True
                     ' DisplayIndex counts only shown columns, in row order. Rows A (shown), B
                     ' (hidden), C (shown) give A=0 and C=1, and B keeps its old index.

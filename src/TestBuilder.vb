@@ -42,6 +42,7 @@ Public Class TestBuilder
                 ' The menu text reads "Copied" for one second, until hideLbl puts it back.
                 tim1.Interval = 1000
                 CopyToClipboardToolStripMenuItem.Text = "      Copied     "
+                RemoveHandler tim1.Tick, AddressOf hideLbl
                 AddHandler tim1.Tick, AddressOf hideLbl
                 tim1.Start()
             End If
@@ -61,7 +62,8 @@ Public Class TestBuilder
     End Sub
 
     Sub clearTable()
-        testGrid.Rows.Clear()
+        ' The grid is bound to the points, so they are cleared from the table.
+        PressureForm.testPoints.Rows.Clear()
     End Sub
 
     Private Sub TestBuilder_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -9,7 +9,10 @@ Public Class digRefBuilder
 
     'Back button - going back to general information tab
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        ' The calibration tab is validated only when moving on, so it is not checked going back.
+        RemoveHandler TabControl1.Deselecting, AddressOf TabControl1_Deselecting
         TabControl1.SelectedIndex = 0
+        AddHandler TabControl1.Deselecting, AddressOf TabControl1_Deselecting
     End Sub
 
     'Next button
@@ -166,11 +169,11 @@ Public Class digRefBuilder
             'make sure positive numbers have a + sign in the correction column
             For Each row As DataGridViewRow In calDataTable.Rows
                 If CDbl(row.Cells("RisingCorr").Value) > 0 Then
-                    row.Cells("RisingCorr").Value = "+" & Val(row.Cells("RisingCorr").Value).ToString
+                    row.Cells("RisingCorr").Value = "+" & Val(row.Cells("RisingCorr").Value).ToString(Format)
                 End If
 
                 If CDbl(row.Cells("FallCorr").Value) > 0 Then
-                    row.Cells("FallCorr").Value = "+" & Val(row.Cells("FallCorr").Value).ToString
+                    row.Cells("FallCorr").Value = "+" & Val(row.Cells("FallCorr").Value).ToString(Format)
                 End If
             Next
 

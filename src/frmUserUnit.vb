@@ -26,7 +26,7 @@ Public Class frmUserUnit
             MsgBox("A custom unit already exists with this name. Your new units will be called " + txtUnitname.Text + " for clarity", MsgBoxStyle.Information, "Unit already exixts")
         End If
         'add newly made units to array and square selection
-        PressureForm.Units.Add(txtUnitname.Text + " (custom)", Val(txtConversion.Text))
+        PressureForm.Units.Add(txtUnitname.Text + " (custom)", CDbl(txtConversion.Text))
         PressureForm.cboUnits.Items.Add(txtUnitname.Text + " (custom)")
 
         'save new unit to file
@@ -51,9 +51,9 @@ Public Class frmUserUnit
             Dim unitnamelement As XmlElement = xDoc.CreateElement("Unit")
             unitnamelement.InnerText = txtUnitname.Text
             Dim unitfactorElement As XmlElement = xDoc.CreateElement("Factor")
-            ' The file keeps the factor text as typed, while the in-memory dictionary holds the
-            ' Val result.
-            unitfactorElement.InnerText = txtConversion.Text
+            ' The file keeps the factor as the start-up reads it with Val, in the invariant
+            ' culture, so "1,000.5" typed is saved as 1000.5.
+            unitfactorElement.InnerText = CDbl(txtConversion.Text).ToString(Globalization.CultureInfo.InvariantCulture)
             Dim unitReferenceElement As XmlElement = xDoc.CreateElement("Reference")
             unitReferenceElement.InnerText = "user defined"
 
@@ -81,7 +81,8 @@ Public Class frmUserUnit
 
         'select newly added unit
         PressureForm.cboUnits.SelectedItem = txtUnitname.Text + " (custom)"
-        Me.ResetText()
+        txtUnitname.ResetText()
+        txtConversion.ResetText()
 
         'populate UnitsGrid
         populateTable()

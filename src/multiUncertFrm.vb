@@ -6,6 +6,7 @@ Public Class multiUncertFrm
     ''' </summary>
     Private Sub multiUncertFrm_Load(sender As Object, e As EventArgs) Handles Me.Activated
         tim.Interval = 5000
+        RemoveHandler tim.Tick, AddressOf multiUncertFrm_Click
         AddHandler tim.Tick, AddressOf multiUncertFrm_Click
         tim.Start()
     End Sub

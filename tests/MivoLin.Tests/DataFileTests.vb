@@ -10,16 +10,16 @@ Public Class DataFileTests
                     App.Expect(Sub(f)
                                    Dim units = CType(f, Global.MivoLin.frmUserUnit)
                                    units.txtUnitname.Text = "hand"
-                                   units.txtConversion.Text = "2.5"
+                                   units.txtConversion.Text = "1,002.5"
                                    units.btnAdd.PerformClick()
                                    listed = units.UnitsGrid.Rows.Count
                                    units.btnOK.PerformClick()
                                End Sub)
                     pf.UnitsToolStripMenuItem.PerformClick()
                     Assert.Equal(1, listed)
-                    Assert.Equal({"hand (custom)=2.5"}, custom())
+                    Assert.Equal({"hand (custom)=1002.5"}, custom())
                     Assert.Equal("hand (custom)", pf.cboUnits.SelectedItem)
-                    Assert.Equal(2.5, pf.TP.UnitFactor)
+                    Assert.Equal(1002.5, pf.TP.UnitFactor)
                     App.Expect(Sub(f)
                                    Dim units = CType(f, Global.MivoLin.frmUserUnit)
                                    units.UnitsGrid.Rows(0).Selected = True

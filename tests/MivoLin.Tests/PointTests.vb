@@ -108,6 +108,13 @@ Public Class PointTests
                     tb.ViewOptionsToolStripMenuItem.PerformClick()
                     Assert.False(tb.testGrid.Columns("Trim Mass (g)").Visible)
                     Assert.Equal("False", XDocument.Load(App.DataFile).Root.Element("TBoptions").Elements("column").Single(Function(c) c.<colName>.Value = "Trim Mass (g)").<colShow>.Value)
+                    ' a saved heading that no column has keeps the options in one block
+                    Dim doc = XDocument.Load(App.DataFile)
+                    doc.Root.Element("TBoptions").AddFirst(<column><colName>Old Heading</colName><colShow>True</colShow></column>)
+                    doc.Save(App.DataFile)
+                    App.Expect(Sub(f) CType(f, Global.MivoLin.TBoptions).OK_Button.PerformClick())
+                    tb.ViewOptionsToolStripMenuItem.PerformClick()
+                    Assert.Single(XDocument.Load(App.DataFile).Root.Elements("TBoptions"))
                     tb.CopyToClipboardToolStripMenuItem.PerformClick()
                     Assert.Contains("3150", Clipboard.GetText())
                     ' a window closed and opened again deletes from its grid and the count at once
@@ -123,6 +130,9 @@ Public Class PointTests
                     tb.ClearAllPointsToolStripMenuItem.PerformClick()
                     Assert.Empty(targets())
                     Assert.Equal("Empty", pf.TBmemoryLbl.Text)
+                    pf.AddPoint.PerformClick()
+                    tb.clearTable()
+                    Assert.Empty(targets())
                 End Sub)
     End Sub
 

@@ -58,6 +58,10 @@ Public Class TesterTests
                                    wizard.resCbo.Text = "0.001"
                                    wizard.refLvlTB.Text = "Connection Port"
                                    wizard.TabControl1.SelectedIndex = 1
+                                   ' Back leaves the calibration tab before it is filled in
+                                   wizard.Button4.PerformClick()
+                                   Assert.Equal(0, wizard.TabControl1.SelectedIndex)
+                                   wizard.TabControl1.SelectedIndex = 1
                                    wizard.certTB.Text = "DPG-CAL-1"
                                    wizard.dateCbo.Value = Today.AddDays(-10)
                                    wizard.calTempTB.Text = "20"
