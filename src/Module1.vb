@@ -180,6 +180,7 @@ Module Module1
                                 ThisPoint.Pressure = 0
                                 ThisPoint.currentWS.Code = ""
                                 ThisPoint.TrimMass = 0
+                                If isPressureInverted Then ThisPoint.Target = -1 * ThisPoint.Target
                                 Exit Sub
                             Else
                                 For Band = f To endf - 1
@@ -205,6 +206,7 @@ Module Module1
                             ThisPoint.Pressure = 0
                             ThisPoint.currentWS.Code = ""
                             ThisPoint.TrimMass = 0
+                            If isPressureInverted Then ThisPoint.Target = -1 * ThisPoint.Target
                             Exit Sub
                         End If
 
@@ -1126,7 +1128,7 @@ Module Module1
 
                 'now loop through looking for just using the just value.
                 For Each p In specList
-                    If smallJUST >= p.min And smallJUST <= p.max Then
+                    If smallJUST <> 0 And smallJUST >= p.min And smallJUST <= p.max Then
                         'pressure is in range
                         If x Is Nothing Then x = p
                         If p.perc < x.perc Then

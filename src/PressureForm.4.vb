@@ -372,6 +372,8 @@ Partial Public Class PressureForm
             PressRange.Text = CStr(selWS.minP * selRange.NomPFactor) & " to " & CStr(selWS.maxP * selRange.NomPFactor) & " " & _
                               selWS.units
         End If
+        ' With no weight set selected, for example while the list is emptied, there is no stack to draw.
+        If selWS Is Nothing Then Exit Sub
 
         TP.setCurrentWS(selWS)
         ShowStackGraphic()

@@ -502,14 +502,14 @@ Partial Public Class PressureForm
 
     Private Sub Generate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Generate.Click
 
-        ' Val reads empty boxes as 0, so this comparison runs before the empty-field check below.
+        ' Val reads empty or non-numeric boxes as 0, so this comparison runs before the numeric check below.
         If Val(minP.Text) > Val(maxP.Text) Then
             MsgBox("The minimum pressure must be lower than the maximum pressure")
             Exit Sub
         End If
 
-        If minP.Text = "" Or maxP.Text = "" Or incrP.Text = "" Then
-            MsgBox("All fields (minimum pressure, maximum pressure and increment) must have values")
+        If Not IsNumeric(minP.Text) Or Not IsNumeric(maxP.Text) Or Not IsNumeric(incrP.Text) Then
+            MsgBox("All fields (minimum pressure, maximum pressure and increment) must have numeric values")
             Exit Sub
         End If
 
@@ -563,6 +563,8 @@ Partial Public Class PressureForm
         ' The menu's top-left corner is mapped into grid coordinates to find the row the menu was
         ' opened on.
         Dim hti As DataGridView.HitTestInfo = pointsList.HitTest(MouseLoc.X - PntListLoc.X, MouseLoc.Y - PntListLoc.Y)
+        ' Over the column header or the empty grid area there is no row to insert before.
+        If hti.RowIndex < 0 Then Exit Sub
         Dim OldRow As DataGridViewRow = pointsList.Rows(hti.RowIndex)
 
         pointsList.Rows.Insert(hti.RowIndex)
@@ -585,8 +587,9 @@ Partial Public Class PressureForm
 
         Dim hti As DataGridView.HitTestInfo = pointsList.HitTest(MouseLoc.X - PntListLoc.X, MouseLoc.Y - PntListLoc.Y)
 
-        ' The grid's new-row placeholder cannot be removed, so it is skipped.
-        If Not pointsList.Rows(hti.RowIndex).IsNewRow Then
+        ' The grid's new-row placeholder cannot be removed, so it is skipped, as is the header or
+        ' empty grid area, which has no row.
+        If hti.RowIndex >= 0 AndAlso Not pointsList.Rows(hti.RowIndex).IsNewRow Then
 
 
             pointsList.Rows.Remove(pointsList.Rows(hti.RowIndex))

@@ -150,7 +150,7 @@ Partial Public Class PressureForm
                     Dim weightSetDesignationHasAdapter As Boolean = True
                     newNode4 = newDocument.CreateElement("weightset")
                     pressureBalanceNode.AppendChild(newNode4)
-                    newNode4.AppendChild(desGrin)
+                    newNode4.AppendChild(desGrin.CloneNode(True))
                     For Each x In newWeightSetArray  'read from weightsetarray into weightset node
                         If x = "alphanum" Then 'check if alphanum wieight set
                             ' A "0" anywhere in the alphanum line turns off alphanumeric
@@ -416,6 +416,7 @@ Partial Public Class PressureForm
                                     addTester = True
                                     Exit For
                                 ElseIf replaceResult = MsgBoxResult.Cancel Then
+                                    addTester = False
                                     Exit For 'nothing changed
                                 End If
 

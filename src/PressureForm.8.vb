@@ -364,13 +364,14 @@ Partial Public Class PressureForm
         ' The step is the current target, or else a tenth of the range maximum in the target box's
         ' units: the display's on the Reference Display tab, the test units on the True Pressure tab.
         ' Example: maxP 100 with convFactor and unit factor of 1 gives 10, shown with the decimals
-        ' getNumberOfDecPlaces returns for digResolution.
+        ' getNumberOfDecPlaces returns for digResolution, with no group separator and a period as
+        ' decimal point, as Val reads it.
         If Val(digStepTxt.Text) = 0 Then
-            Dim ScreenFormat As String = "{0:N" & CustomFont.getNumberOfDecPlaces(digResolution) & "}"
+            Dim ScreenFormat As String = "{0:F" & CustomFont.getNumberOfDecPlaces(digResolution) & "}"
             If Val(digTargTB.Text) <> 0 Then
                 digStepTxt.Text = digTargTB.Text
             Else
-                digStepTxt.Text = String.Format(ScreenFormat, TP.currentRange.maxP * TP.currentRange.convFactor / If(TargetContrlPnl.SelectedTab Is DigRefTab, TP.digUnitFactor, TP.UnitFactor) / 10)
+                digStepTxt.Text = String.Format(Globalization.CultureInfo.InvariantCulture, ScreenFormat, TP.currentRange.maxP * TP.currentRange.convFactor / If(TargetContrlPnl.SelectedTab Is DigRefTab, TP.digUnitFactor, TP.UnitFactor) / 10)
             End If
         Else
             ' Val reads the text with a period as decimal point whatever the culture, stops at the
@@ -386,11 +387,11 @@ Partial Public Class PressureForm
         End If
         ' Same as stepping up; later clicks subtract the step.
         If Val(digStepTxt.Text) = 0 Then
-            Dim ScreenFormat As String = "{0:N" & CustomFont.getNumberOfDecPlaces(digResolution) & "}"
+            Dim ScreenFormat As String = "{0:F" & CustomFont.getNumberOfDecPlaces(digResolution) & "}"
             If Val(digTargTB.Text) <> 0 Then
                 digStepTxt.Text = digTargTB.Text
             Else
-                digStepTxt.Text = String.Format(ScreenFormat, TP.currentRange.maxP * TP.currentRange.convFactor / If(TargetContrlPnl.SelectedTab Is DigRefTab, TP.digUnitFactor, TP.UnitFactor) / 10)
+                digStepTxt.Text = String.Format(Globalization.CultureInfo.InvariantCulture, ScreenFormat, TP.currentRange.maxP * TP.currentRange.convFactor / If(TargetContrlPnl.SelectedTab Is DigRefTab, TP.digUnitFactor, TP.UnitFactor) / 10)
             End If
         Else
             digTargTB.Text = Val(digTargTB.Text) - Val(digStepTxt.Text)

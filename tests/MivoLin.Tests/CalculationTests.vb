@@ -86,6 +86,15 @@ Public Class CalculationTests
                     pf.Button15.PerformClick()
                     Assert.Equal("100", pf.digTargTB.Text)
                     Assert.False(pf.TP.isRising)
+                    ' a tenth of the range of 1000 or more steps in full
+                    pf.TargetContrlPnl.SelectedTab = pf.TruePressTab
+                    App.Expect(Sub(f) CType(f, Global.MivoLin.frmDigitalUnits).No_Button.PerformClick())
+                    pf.cboUnits.SelectedItem = "mbar"
+                    pf.digTargTB.Text = "0"
+                    pf.digStepTxt.Text = ""
+                    pf.digStepUp.PerformClick()
+                    pf.digStepUp.PerformClick()
+                    Assert.Equal("1000", pf.digTargTB.Text)
                 End Sub)
     End Sub
 
@@ -123,11 +132,18 @@ Public Class CalculationTests
                     App.WriteDemoDataFile()
                     Dim pf = App.StartMainForm()
                     pf.snglmultiBtn.PerformClick()
-                    pf.minP.Text = "1000"
+                    ' a bound that is no number is refused
+                    pf.minP.Text = "low"
                     pf.maxP.Text = "3000"
                     pf.incrP.Text = "1000"
+                    App.Expect(Sub(f) f.DialogResult = DialogResult.OK)
+                    pf.Generate.PerformClick()
+                    pf.minP.Text = "1000"
                     pf.RiseFallRadio.Checked = True
                     pf.Generate.PerformClick()
+                    ' Insert over the column header adds no point
+                    pf.ContextMenuStrip1.Show(pf.pointsList, New Drawing.Point(5, 5))
+                    pf.InsertPointToolStripMenuItem.PerformClick()
                     pf.Button10.PerformClick()
                     Assert.Equal({"1000", "2000", "3000", "2000", "1000"}, pf.testPoints.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Target Pressure"))))
                 End Sub)

@@ -68,6 +68,13 @@ Public Class DataFileTests
                     Assert.Equal({"DEMO-0001 OBSOLETE", "DEMO-0002", "DEMO-0001-2025"}, XDocument.Load(App.DataFile).Root.Elements("pressurebalance").Select(Function(t) t.<certNo>.Value))
                     Assert.Equal(3, pf.cboModelRange.Items.Count)
                     Assert.True(IO.File.Exists(IO.Path.Combine(App.DataDir, "Processed", "recal.calveto")))
+                    ' the same certificate imported from the menu and cancelled is not added
+                    Dim same = IO.Path.Combine(App.ConfigDir, "same.calveto")
+                    Call New XDocument(New XElement("aplxdata", standard.Root.Elements("pressurebalance").Last())).Save(same)
+                    App.Expect(Sub(f) App.ChooseFile(f, same))
+                    App.Expect(Sub(f) f.DialogResult = DialogResult.Cancel)
+                    pf.CALVETODataFileToolStripMenuItem.PerformClick()
+                    Assert.Equal(3, XDocument.Load(App.DataFile).Root.Elements("pressurebalance").Count())
                 End Sub)
     End Sub
 

@@ -20,6 +20,20 @@ Public Class PointTests
                     pf.ReCalcForm()
                     pf.AddPoint.PerformClick()
                     Assert.Equal(1, pf.testPoints.Rows.Count)
+                    ' a vacuum target the weights can't reach keeps its sign
+                    pf.cboModelRange.SelectedIndex = 1
+                    pf.txtTarget.Text = "-200"
+                    pf.ReCalcForm()
+                    Assert.Equal(-200.0, pf.TP.Target)
+                    ' a target above every band of the certificate is alarmed
+                    App.WriteDemoDataFile()
+                    Dim data = XDocument.Load(App.DataFile)
+                    data.Root.Element("pressurebalance").Descendants("accuracy").Last().Remove()
+                    data.Save(App.DataFile)
+                    pf = App.StartMainForm()
+                    pf.txtTarget.Text = "3150"
+                    pf.ReCalcForm()
+                    Assert.Equal("Target is outside certified range for this piston", pf.lblWarning1.Text)
                 End Sub)
     End Sub
 

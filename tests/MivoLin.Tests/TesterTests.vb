@@ -29,7 +29,8 @@ Public Class TesterTests
                     Dim lines = {"Piston 1", "Old Gauge Co", "OG-70", "OG-1", "9.80665", "-", "Oil 70 MPa", "P-70", "4.9", "-", "100", "-",
                                  "0.000000001", "-", "-", "1", "OLD-7", "#03/14/2020", "0.025", "0.1", "Piston base", "0.000009", "Mineral Oil", "848",
                                  "No More Pistons", "Weight Set 1", "-", "Old set", "0", "1", "kPa", "2000", "7000", "0", "-",
-                                 "1", "2000", "999.9", "0.01", "2", "2000", "999.9", "0.01", "3", "1000", "499.9", "0.005", "No More Weight Sets"}
+                                 "1", "2000", "999.9", "0.01", "2", "2000", "999.9", "0.01", "3", "1000", "499.9", "0.005",
+                                 "Weight Set 2", "-", "Small set", "0", "1", "kPa", "500", "1500", "0", "-", "1", "500", "249.9", "0.01", "No More Weight Sets"}
                     IO.File.WriteAllLines(IO.Path.Combine(App.DataDir, "Inbox", "old.calveto"), lines)
                     Dim pf = App.StartMainForm()
                     Assert.True(IO.File.Exists(IO.Path.Combine(App.DataDir, "Processed", "old.calveto")))
@@ -38,6 +39,8 @@ Public Class TesterTests
                     pf.cboModelRange.SelectedItem = imported
                     Assert.Equal("Old set", pf.cboWeightSet.Text)
                     Assert.Equal("2000 to 7000 kPa", pf.PressRange.Text)
+                    ' each weight set keeps the design gravity
+                    Assert.Equal({"9.80665", "9.80665"}, XDocument.Load(App.DataFile).Root.Elements("pressurebalance").Last().Elements("weightset").Select(Function(w) w.<desgrav>.Value))
                 End Sub)
     End Sub
 
