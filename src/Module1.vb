@@ -116,7 +116,7 @@ Module Module1
                             LHead = (Val(ThisPoint.Head) * ThisPoint.Gravity _
                                     * (Val(ThisPoint.currentRange.FluidDensity) - 1.2)) / 1000000
                         Else
-                            LHead = (Val(ThisPoint.Target) * ThisPoint.Head * 0.0000001118)
+                            LHead = (Val(ThisPoint.Target) * ThisPoint.UnitFactor * ThisPoint.Head * 0.0000001118)
                         End If
                         Dim UpperPressure, LowerPressure As Double
                         Dim UpperLimitForce, LowerLimitForce As Double
@@ -954,9 +954,9 @@ Module Module1
                              Optional ByVal drift As Double = Nothing) As Boolean
             Try
                 If isRisingCondition Then
-                    risingCal.Add(nominalPressure, correction, uncertainty, drift)
+                    Return risingCal.Add(nominalPressure, correction, uncertainty, drift)
                 Else
-                    fallingCal.Add(nominalPressure, correction, uncertainty, drift)
+                    Return fallingCal.Add(nominalPressure, correction, uncertainty, drift)
                 End If
 
             Catch ex As Exception

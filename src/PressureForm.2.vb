@@ -143,11 +143,7 @@ Partial Public Class PressureForm
         txtTarget.ForeColor = Color.Black
         txtTolerance.Text = "0.5"
         btnGravity.Text = NumStr(TP.Gravity, 7) & " " & Chr(177) & " " & NumStr(TP.GravityUnc, 2) & " m/s" & Chr(178)
-        If TP.Temperature <> Nothing Then
-            txtTemperature.Text = TP.Temperature.ToString
-        Else
-            txtTemperature.Text = "20.0"
-        End If
+        txtTemperature.Text = TP.Temperature.ToString
         txtTemperatureUnc.Text = TP.TempUnc.ToString
         txtHead.Text = Format(TP.Head, "###0")
         txtHeadUnc.Text = Format(TP.HeadUnc, "###0")

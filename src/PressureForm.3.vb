@@ -279,12 +279,10 @@ Partial Public Class PressureForm
             TP.HeadUnc = CDbl(txtHeadUnc.Text)
 
             If Not TP.PressRef.isDigital Then
-                ' A gravity more than 0.04 away from standardGrav only warns. It returns True, and
-                ' the checks below it are not run.
+                ' A gravity more than 0.04 away from standardGrav only warns, and the checks below
+                ' it still run.
                 If Math.Abs(Val(btnGravity.Text) - standardGrav) > 0.04 Then
                     MsgBox("Check Gravity - long way from normal")
-                    haltValidation = False
-                    Return True
                 End If
 
                 If IUTInfoProvided Then
@@ -373,8 +371,9 @@ Partial Public Class PressureForm
 
             If digUnits <> Me.lblUnits.Text And digUnits <> "" Then
                 ' When the display units differ, decimal places shift by the log10 of the
-                ' conversion ratio. The Double result is rounded to an Integer on assignment.
-                dps = dps + Math.Log10(getUnitConversion(Me.lblUnits.Text) / getUnitConversion(digUnits))
+                ' conversion ratio, but not below none. The Double result is rounded to an Integer
+                ' on assignment.
+                dps = Math.Max(0, dps + Math.Log10(getUnitConversion(Me.lblUnits.Text) / getUnitConversion(digUnits)))
             End If
             sformat = "{0:N" & (dps).ToString & "}"
             lblPressure.Text = String.Format(sformat, TP.Pressure)
@@ -423,13 +422,13 @@ Partial Public Class PressureForm
             If Not TP.PressRef.isDigital AndAlso Not TP.Pressure = 0 Then
                 ' The pressure is converted to the weight set's units and compared with its range
                 ' scaled by NomPFactor, with a 5 % margin. For example, minP 10 and factor 1 alarm
-                ' below 9.5. Only the lower check uses Abs.
+                ' below 9.5. Both checks use Abs, so a vacuum is checked by its size.
                 If Math.Abs(TP.Pressure * TP.UnitFactor / getUnitConversion(TP.currentWS.units)) < TP.currentWS.minP * TP.currentRange.NomPFactor * 0.95 Then
                     TP.Alarm1 = "Target is below range for this piston/weight set"
                     TP.Uncertainty = 0
                     AddPoint.Enabled = False
                 End If
-                If TP.Pressure * TP.UnitFactor / getUnitConversion(TP.currentWS.units) > TP.currentWS.maxP * TP.currentRange.NomPFactor * 1.05 Then
+                If Math.Abs(TP.Pressure * TP.UnitFactor / getUnitConversion(TP.currentWS.units)) > TP.currentWS.maxP * TP.currentRange.NomPFactor * 1.05 Then
                     TP.Alarm1 = "Target is above range for this piston/weight set"
                     TP.Uncertainty = 0
                     AddPoint.Enabled = False

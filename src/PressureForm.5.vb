@@ -15,6 +15,11 @@ Partial Public Class PressureForm
         Dim RectSize As Size
         Dim locX As Integer
 
+        ' The old stack's boxes, labels, shape container and their own fonts are released first.
+        For Each old As Control In WeightsPanel.Controls.Cast(Of Control)().ToArray()
+            If old.Font IsNot WeightsPanel.Font Then old.Font.Dispose()
+            old.Dispose()
+        Next
         WeightsPanel.Controls.Clear() ' clears old stack so I can recreate it
 
         Dim UB As Integer = UBound(TP.currentWS.Weights)

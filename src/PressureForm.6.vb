@@ -37,8 +37,8 @@ Partial Public Class PressureForm
                             ' / 8. For example, a resolution of 0.1 gives 0.0125.
                             If (cboOnOffNominal.SelectedIndex = 1) And (IUTInfoProvided = True) Then
                                 ' CSng throws InvalidCastException on non-numeric text. That ends
-                                ' in the empty handler at the end of this method, so no rows are
-                                ' added and no message is shown.
+                                ' in the handler at the end of this method, so no rows are added
+                                ' and the user is told.
                                 TP.Tolerance = CSng(txtResolution.Text) / 8
                             Else
                                 Dim TolTestPt = txtTolerance.Text
@@ -149,6 +149,7 @@ Partial Public Class PressureForm
                 End If
 
             Catch ex As InvalidCastException
+                MsgBox("Tolerance or resolution is not set correctly")
             End Try
         End If
     End Sub

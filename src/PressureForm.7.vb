@@ -30,7 +30,8 @@ Partial Public Class PressureForm
         Dim importSuccess As Boolean = False
         Dim FileStream As System.IO.Stream = Nothing
         Try
-            Dim streamReader As New System.IO.StreamReader(fileName)
+            FileStream = New System.IO.FileStream(fileName, IO.FileMode.Open, IO.FileAccess.Read)
+            Dim streamReader As New System.IO.StreamReader(FileStream)
             Dim newDocument As New XmlDocument()
             Dim calvetoNode As XmlNode = newDocument.CreateElement("aplxdata")
             Dim pressureBalanceNode As XmlNode = newDocument.CreateElement("pressurebalance")
@@ -441,6 +442,7 @@ Partial Public Class PressureForm
 
         Catch directoryException As Exception
             MessageBox.Show(String.Concat("Cannot read file from disk. Error: ", directoryException.Message))
+            importSuccess = False ' nothing was saved
         Finally
             If FileStream IsNot Nothing Then
                 FileStream.Close()

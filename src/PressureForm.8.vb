@@ -195,7 +195,7 @@ Partial Public Class PressureForm
                     For Each Column As Object In CopyRow.ItemArray  'add data to dataobject for copy/paste 
                         copiedWeightDataObject.SetText(copiedWeightDataObject.GetText & Column & vbTab)
                     Next
-                    copiedWeightDataObject.SetData(CopyRow.ItemArray.ToString().GetType(), CopyRow.ItemArray.ToString())
+                    copiedWeightDataObject.SetData(GetType(String), copiedWeightDataObject.GetText())
 
                     If copiedWeightDataObject IsNot Nothing Then 'add dataobject to clipboard
                         My.Computer.Clipboard.SetDataObject(copiedWeightDataObject)
@@ -203,6 +203,7 @@ Partial Public Class PressureForm
                 End If
             End If
         Catch ex As Exception
+            MsgBox("Unable to add or copy the point. Error: " & ex.Message)
         End Try
     End Sub
     Private Sub TBhlpBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBhlpBtn.Click
