@@ -116,7 +116,7 @@ Module Module1
                             LHead = (Val(ThisPoint.Head) * ThisPoint.Gravity _
                                     * (Val(ThisPoint.currentRange.FluidDensity) - 1.2)) / 1000000
                         Else
-                            LHead = (Val(ThisPoint.Target) * ThisPoint.Head * 0.0000001118)
+                            LHead = (Val(ThisPoint.Target) * ThisPoint.UnitFactor * ThisPoint.Head * 0.0000001118)
                         End If
                         Dim UpperPressure, LowerPressure As Double
                         Dim UpperLimitForce, LowerLimitForce As Double
@@ -180,6 +180,7 @@ Module Module1
                                 ThisPoint.Pressure = 0
                                 ThisPoint.currentWS.Code = ""
                                 ThisPoint.TrimMass = 0
+                                If isPressureInverted Then ThisPoint.Target = -1 * ThisPoint.Target
                                 Exit Sub
                             Else
                                 For Band = f To endf - 1
@@ -205,6 +206,7 @@ Module Module1
                             ThisPoint.Pressure = 0
                             ThisPoint.currentWS.Code = ""
                             ThisPoint.TrimMass = 0
+                            If isPressureInverted Then ThisPoint.Target = -1 * ThisPoint.Target
                             Exit Sub
                         End If
 
@@ -952,9 +954,9 @@ Module Module1
                              Optional ByVal drift As Double = Nothing) As Boolean
             Try
                 If isRisingCondition Then
-                    risingCal.Add(nominalPressure, correction, uncertainty, drift)
+                    Return risingCal.Add(nominalPressure, correction, uncertainty, drift)
                 Else
-                    fallingCal.Add(nominalPressure, correction, uncertainty, drift)
+                    Return fallingCal.Add(nominalPressure, correction, uncertainty, drift)
                 End If
 
             Catch ex As Exception
@@ -1126,7 +1128,7 @@ Module Module1
 
                 'now loop through looking for just using the just value.
                 For Each p In specList
-                    If smallJUST >= p.min And smallJUST <= p.max Then
+                    If smallJUST <> 0 And smallJUST >= p.min And smallJUST <= p.max Then
                         'pressure is in range
                         If x Is Nothing Then x = p
                         If p.perc < x.perc Then

@@ -30,7 +30,8 @@ Partial Public Class PressureForm
         Dim importSuccess As Boolean = False
         Dim FileStream As System.IO.Stream = Nothing
         Try
-            Dim streamReader As New System.IO.StreamReader(fileName)
+            FileStream = New System.IO.FileStream(fileName, IO.FileMode.Open, IO.FileAccess.Read)
+            Dim streamReader As New System.IO.StreamReader(FileStream)
             Dim newDocument As New XmlDocument()
             Dim calvetoNode As XmlNode = newDocument.CreateElement("aplxdata")
             Dim pressureBalanceNode As XmlNode = newDocument.CreateElement("pressurebalance")
@@ -150,7 +151,7 @@ Partial Public Class PressureForm
                     Dim weightSetDesignationHasAdapter As Boolean = True
                     newNode4 = newDocument.CreateElement("weightset")
                     pressureBalanceNode.AppendChild(newNode4)
-                    newNode4.AppendChild(desGrin)
+                    newNode4.AppendChild(desGrin.CloneNode(True))
                     For Each x In newWeightSetArray  'read from weightsetarray into weightset node
                         If x = "alphanum" Then 'check if alphanum wieight set
                             ' A "0" anywhere in the alphanum line turns off alphanumeric
@@ -416,6 +417,7 @@ Partial Public Class PressureForm
                                     addTester = True
                                     Exit For
                                 ElseIf replaceResult = MsgBoxResult.Cancel Then
+                                    addTester = False
                                     Exit For 'nothing changed
                                 End If
 
@@ -440,6 +442,7 @@ Partial Public Class PressureForm
 
         Catch directoryException As Exception
             MessageBox.Show(String.Concat("Cannot read file from disk. Error: ", directoryException.Message))
+            importSuccess = False ' nothing was saved
         Finally
             If FileStream IsNot Nothing Then
                 FileStream.Close()
