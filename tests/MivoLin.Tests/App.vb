@@ -20,6 +20,9 @@ Public NotInheritable Class App
 
     Shared Sub New()
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", ConfigDir)
+        ' Mono's file dialogs open in the last one's folder, kept in the user's Mono settings. A folder
+        ' since deleted opens the Desktop view, where the typed path is not opened, so they start afresh.
+        GetType(Form).Assembly.GetType("System.Windows.Forms.MWFConfig")?.GetMethod("RemoveClassValue").Invoke(Nothing, {"FileDialog", "LastFolder"})
         Dim t As New Thread(Sub()
                                 For Each a In work.GetConsumingEnumerable()
                                     a()
