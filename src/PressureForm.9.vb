@@ -1,4 +1,0 @@
-Partial Public Class PressureForm
-    Inherits Form
-
-End Class
