@@ -33,7 +33,7 @@ Partial Public Class PressureForm
         ReDim WeightRight(UB)
 
         Dim locY, locPadY, MinH, TotH As Integer
-        Dim fntSmall As New Font("Microsoft san serif", 7)
+        Dim fntSmall As New Font("Microsoft Sans Serif", 7)
 
         MinH = 2
         ' With more than 27 weights, the gap between boxes drops to 1 px so the stack fits.
@@ -257,7 +257,7 @@ Partial Public Class PressureForm
             .Location = New System.Drawing.Point(TallWeights + 9, locY - 17)
             If locY < 35 Then .Location = New System.Drawing.Point(100, 34)
 
-            .Font = New Font("Microsoft san serif", 8)
+            .Font = New Font("Microsoft Sans Serif", 8)
             .Visible = True
             WeightsPanel.Controls.Add(lblTrim)
             ' UpdateStackGraphic finds this label by its handle to set the trim mass text and

@@ -18,7 +18,7 @@ Partial Public Class PressureForm
             ' is clipped rather than growing the box.
             AutoSize = False
             TextAlign = ContentAlignment.MiddleCenter
-            Font = New System.Drawing.Font("Microsoft san serif", 8)
+            Font = New System.Drawing.Font("Microsoft Sans Serif", 8)
         End Sub
     End Class
 
