@@ -43,7 +43,7 @@ Partial Public Class PressureForm
             Dim newNode6 As XmlNode
             Dim newNode7 As XmlNode
             ' Holds the desgrav text of the last piston read, for adding to weight sets.
-            Dim desGrin As XmlNode = newDocument.CreateElement("desgrav")
+            Dim desGrav As XmlNode = newDocument.CreateElement("desgrav")
             newDocument.AppendChild(calvetoNode)
             calvetoNode.AppendChild(pressureBalanceNode)
 
@@ -98,7 +98,7 @@ Partial Public Class PressureForm
                                     End If
                                     newNode3.Attributes.Append(range2)
                                 ElseIf newNode.Name = "desgrav" Then
-                                    desGrin.InnerText = newNode.InnerText
+                                    desGrav.InnerText = newNode.InnerText
                                     newNode3.AppendChild(newNode)
                                 ElseIf newNode.Name = "A0U" Or newNode.Name = "distU" Or newNode.Name = "massU" Then
                                     newNode.InnerText = newNode.InnerText * 2
@@ -151,7 +151,7 @@ Partial Public Class PressureForm
                     Dim weightSetDesignationHasAdapter As Boolean = True
                     newNode4 = newDocument.CreateElement("weightset")
                     pressureBalanceNode.AppendChild(newNode4)
-                    newNode4.AppendChild(desGrin.CloneNode(True))
+                    newNode4.AppendChild(desGrav.CloneNode(True))
                     For Each x In newWeightSetArray  'read from weightsetarray into weightset node
                         If x = "alphanum" Then 'check if alphanum wieight set
                             ' A "0" anywhere in the alphanum line turns off alphanumeric
