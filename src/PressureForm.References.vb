@@ -181,14 +181,12 @@ Partial Public Class PressureForm
                     Dim resolution As Double = CDbl(el.Elements("resolution").Value)
                     Dim tempCoeff As Double = CDbl(el.Elements("tempCoeff").Value)
                     Dim calTemp As Double = CDbl(el.Elements("caltemp").Value)
-                    Dim driftAllowance As New Range(model, sn, reference, minP, maxP, convFactor, nativeUnit, resolution, tempCoeff, calTemp)
+                    Dim r As New Range(model, sn, reference, minP, maxP, convFactor, nativeUnit, resolution, tempCoeff, calTemp)
                     el.Elements("unit").Value = nativeUnit
                     el.Elements("reference").Value = reference
                     el.Elements("sn").Value = sn
                     el.Elements("model").Value = model
 
-
-                    Dim r As Range = driftAllowance
 
                     Dim calPoints = From a In el.Elements("calpoints").Elements("point")
 
