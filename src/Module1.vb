@@ -289,16 +289,16 @@ Module Module1
             Dim u_temp_extra As Double = 2.4277456647398842E-06 * HeadlessPress 'other term of the piston area temperature correction
 
             'calibration data uncertaities
-            Dim uCylinder_area, uPistMass, uTareMass, uWeightMass As Double
+            Dim uCylinder_area, uDistortion, uTareMass, uWeightMass As Double
             If ThisPoint.currentRange.UncEnv.specList.Count = 0 Then
 
                 Dim uArea As Double = ThisPoint.currentRange.AreaUnc / 2 * HeadlessPress / ThisPoint.currentRange.Area
                 'area contribution from reference to 20 degrees
-                uPistMass = ThisPoint.currentRange.DistUnc / 2 * HeadlessPress ^ 2 'distortion standard uncertainity
+                uDistortion = ThisPoint.currentRange.DistUnc / 2 * HeadlessPress ^ 2 'distortion standard uncertainity
                 uTareMass = ThisPoint.currentRange.MtarrUnc / 2 * ThisPoint.Gravity / ThisPoint.currentRange.Area
                 uWeightMass = ThisPoint.currentWS.SelectionMassUncertainty / 2 * ThisPoint.Gravity / _
                                                                          ThisPoint.currentRange.Area
-                uCylinder_area = Math.Sqrt(uArea ^ 2 + uPistMass ^ 2 + uTareMass ^ 2 + uWeightMass ^ 2)
+                uCylinder_area = Math.Sqrt(uArea ^ 2 + uDistortion ^ 2 + uTareMass ^ 2 + uWeightMass ^ 2)
                 ' we know that envuncertainty is included in the cal data. if we have an envspec list, that means we're going to want
                 ' to subtract the envuncertainty to avoid a double count. Otherwise, it won't be calculated anywhere else.
             Else
@@ -581,7 +581,7 @@ Module Module1
             Dim Rec As Integer
             Dim i As Integer = 0, j As Integer = 0
             Dim tstr As String, ostr As String
-            Dim decrement As Boolean = False
+            Dim consecutive As Boolean = False
             Dim isNumber As Boolean = False
             Dim strSeparator As String = ""
             Code = ""
@@ -612,12 +612,12 @@ Module Module1
 
                     Do
                         tstr = strLoadedIDs(Rec)
-                        decrement = False
+                        consecutive = False
 
                         If isNumber Then
-                            If Val(tstr) - Val(ostr) = 1 Then decrement = True
+                            If Val(tstr) - Val(ostr) = 1 Then consecutive = True
                         Else
-                            If Asc(tstr) - Asc(ostr) = 1 Then decrement = True
+                            If Asc(tstr) - Asc(ostr) = 1 Then consecutive = True
                         End If
 
                         If Rec = i - 1 Then 'last item
@@ -625,7 +625,7 @@ Module Module1
                                 Code &= strSeparator & tstr
                             End If
 
-                            If decrement Then
+                            If consecutive Then
                                 If j = 1 Then Code &= strSeparator & ostr & strSeparator & tstr
                                 If j > 1 Then Code &= "-" & tstr
                             Else
@@ -633,7 +633,7 @@ Module Module1
                                 If j > 1 Then Code &= "-" & ostr & strSeparator & tstr
                             End If
                         Else
-                            If decrement Then
+                            If consecutive Then
                                 j += 1
                             Else
                                 If j = 0 Then 'signals to add the new number

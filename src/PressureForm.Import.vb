@@ -63,7 +63,7 @@ Partial Public Class PressureForm
                 Do While InStr(line, "Piston", CompareMethod.Text) > 0 And line <> "No More Pistons" 'Potential issue with detection of next piston line and end of too early workaround ok for now
                     ' Every range gets canDoVacuum, set to False first and True only if the
                     ' range name contains "vac" in any case.
-                    Dim parentNode As XmlNode = newDocument.CreateElement("canDoVacuum")
+                    Dim canDoVacuumNode As XmlNode = newDocument.CreateElement("canDoVacuum")
                     newNode2 = newDocument.CreateElement("piston")
                     newNode3 = newDocument.CreateElement("range")
                     newNode5 = newDocument.CreateElement("HashCode")
@@ -73,8 +73,8 @@ Partial Public Class PressureForm
                     newNode2.AppendChild(newNode3)
                     pressureBalanceNode.AppendChild(newNode2)
 
-                    parentNode.InnerText = "False"
-                    newNode3.AppendChild(parentNode)
+                    canDoVacuumNode.InnerText = "False"
+                    newNode3.AppendChild(canDoVacuumNode)
                     For Each x In newHeaderArray  'Load data into the piston, range, other DWT nodes
                         If x <> "skip" Then
                             newNode = newDocument.CreateElement(x)
@@ -94,7 +94,7 @@ Partial Public Class PressureForm
                                     Dim range2 As XmlAttribute = newDocument.CreateAttribute("name")  'adds name attribute into range for interface
                                     range2.Value = newNode.InnerText
                                     If InStr(LCase(newNode.InnerText), "vac") > 0 Then
-                                        parentNode.InnerText = "True"
+                                        canDoVacuumNode.InnerText = "True"
                                     End If
                                     newNode3.Attributes.Append(range2)
                                 ElseIf newNode.Name = "desgrav" Then
@@ -148,7 +148,7 @@ Partial Public Class PressureForm
 
                 Do While InStr(line, "Weight Set", CompareMethod.Text) > 0 And line <> "No More Weight Sets" 'Detect next weight header or the end of weight sets
                     'Add the Weight Set
-                    Dim weightSetDesignationHasAdapter As Boolean = True
+                    Dim isAlphanumericSet As Boolean = True
                     newNode4 = newDocument.CreateElement("weightset")
                     pressureBalanceNode.AppendChild(newNode4)
                     newNode4.AppendChild(desGrav.CloneNode(True))
@@ -157,7 +157,7 @@ Partial Public Class PressureForm
                             ' A "0" anywhere in the alphanum line turns off alphanumeric
                             ' designations. The line itself is not stored.
                             If InStr(streamReader.ReadLine, "0") > 0 Then
-                                weightSetDesignationHasAdapter = False
+                                isAlphanumericSet = False
                             End If
                         Else
                             If x <> "skip" Then
@@ -222,7 +222,7 @@ Partial Public Class PressureForm
                                     If LCase(newNode.InnerText) = "adaptor a" Then newNode.InnerText = "A" 'if ID is adaptor A, then change to letter A.
                                     ' For non-alphanumeric sets the ID becomes the running
                                     ' number j, replacing even "A".
-                                    If weightSetDesignationHasAdapter = False Then newNode.InnerText = j
+                                    If isAlphanumericSet = False Then newNode.InnerText = j
                                     newNode7.Attributes.Append(designation)
                                     j = j + 1
 

@@ -210,21 +210,21 @@ Partial Public Class PressureForm
         Help.ShowHelp(Me, Application.StartupPath & "\Resources\mivolinhlp.chm", HelpNavigator.TopicId, "150") 'help about calculation
     End Sub
     Private Sub LoadDemoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadDemoToolStripMenuItem.Click
-        Dim booHasMivoLinBalances = standardData.Descendants("pressurebalance")
+        Dim mivoLinBalances = standardData.Descendants("pressurebalance")
         Dim ClientDocument As XDocument
 
         ' The user's file must already exist and be valid XML; load and save errors are not caught
         ' here.
         ClientDocument = XDocument.Load(calvetoFilePath)
-        For Each element In booHasMivoLinBalances
+        For Each element In mivoLinBalances
             ' Copying the element leaves standardData untouched, so the demo data can be merged
             ' again later.
             Dim NewElement = New XElement(element)
             Dim Duplicate = False
             ' Compares only the first certNo of each balance. A balance whose number already
             ' exists in the user's file is skipped, so repeated loads add nothing new.
-            For Each WS In From n In ClientDocument.Descendants("pressurebalance") Select n
-                If WS.Descendants("certNo").Value = NewElement.Descendants("certNo").Value Then
+            For Each storedBalance In From n In ClientDocument.Descendants("pressurebalance") Select n
+                If storedBalance.Descendants("certNo").Value = NewElement.Descendants("certNo").Value Then
                     Duplicate = True
                 End If
             Next
@@ -331,11 +331,11 @@ Partial Public Class PressureForm
         Label24.Text = "►"
         DigIUTInfoPnl.Size = New System.Drawing.Size(328, 30)
         DwtIUTInfoPnl.Size = New System.Drawing.Size(328, 30)
-        Dim xDiff = wsResultPnl.Location.Y - IUTResultPnl.Location.Y
+        Dim yDiff = wsResultPnl.Location.Y - IUTResultPnl.Location.Y
         ' Slides back over the current gap in five steps. The assignment after the loop then snaps
         ' it exactly onto IUTResultPnl.
         For i = 100 To 0 Step -25
-            wsResultPnl.Location = New Point(IUTResultPnl.Location.X, IUTResultPnl.Location.Y + CInt(xDiff * (i / 100)))
+            wsResultPnl.Location = New Point(IUTResultPnl.Location.X, IUTResultPnl.Location.Y + CInt(yDiff * (i / 100)))
             System.Threading.Thread.Sleep(10)
         Next
         wsResultPnl.Location = IUTResultPnl.Location
@@ -356,7 +356,7 @@ Partial Public Class PressureForm
     Private Sub ReferenceDataFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ReferenceDataFileToolStripMenuItem.Click
         testerManage.ShowDialog()
     End Sub
-    Private Sub Button14_Click(sender As Object, e As EventArgs) Handles digStepUp.Click
+    Private Sub digStepUp_Click(sender As Object, e As EventArgs) Handles digStepUp.Click
         If digStepTxt.Visible = False Then
             digStepTxt.Visible = True
             Label67.Visible = True

@@ -32,14 +32,14 @@ Partial Public Class PressureForm
 
                     For Each rl As XElement In ranges
                         Dim elName As String = rl.@name
-                        Dim elModel As String = rl.Elements("sn").Value
+                        Dim elSN As String = rl.Elements("sn").Value
                         ' CDbl and CDate use the current culture, so the file's decimal separators
                         ' and date formats must match the machine's settings. Any value that will
                         ' not convert throws, and the outer handler then stops the whole load.
                         Dim desgrav As Double = CDbl(rl.Elements("desgrav").Value)
                         Dim mass As Double = CDbl(rl.Elements("mass").Value)
                         Dim massU As Double = CDbl(rl.Elements("massU").Value)
-                        Dim model As String = rl.Elements("reference").Value
+                        Dim elReference As String = rl.Elements("reference").Value
                         Dim dist As Double = CDbl(rl.Elements("dist").Value)
                         Dim distU As Double = CDbl(rl.Elements("distU").Value)
                         Dim A0 As Double = CDbl(rl.Elements("A0").Value)
@@ -49,10 +49,10 @@ Partial Public Class PressureForm
                         Dim me1 As Double = CDbl(rl.Elements("me").Value)
                         Dim meU As Double = CDbl(rl.Elements("meU").Value)
 
-                        Dim r As New Range(elName, elModel, desgrav, mass, massU, model, dist, distU, A0, A0U, _
+                        Dim r As New Range(elName, elSN, desgrav, mass, massU, elReference, dist, distU, A0, A0U, _
                         tCoeff, pfactor, me1, meU)
-                        rl.Elements("reference").Value = model
-                        rl.Elements("sn").Value = elModel
+                        rl.Elements("reference").Value = elReference
+                        rl.Elements("sn").Value = elSN
                         rl.@name = elName
 
                         With r

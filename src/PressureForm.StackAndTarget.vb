@@ -7,7 +7,7 @@ Partial Public Class PressureForm
 
     Public Sub ShowStackGraphic()
         ' Weight boxes meet at this x. Left boxes end here and right boxes start here.
-        Dim TallWeights As Integer = WeightsPanel.Width / 2
+        Dim centerX As Integer = WeightsPanel.Width / 2
         Dim ShapeColor As Color = Color.Gray
 
         Dim MyContainer As New ShapeContainer
@@ -135,7 +135,7 @@ Partial Public Class PressureForm
                 .Size = RectSize
 
                 .BackColor = ShapeColor
-                locX = TallWeights - RectSize.Width
+                locX = centerX - RectSize.Width
                 locY = locY - MinH - RectSize.Height
                 .Location = New System.Drawing.Point(locX, locY)
 
@@ -189,7 +189,7 @@ Partial Public Class PressureForm
 
                 .BackColor = ShapeColor
 
-                .Location = New System.Drawing.Point(TallWeights, locY)
+                .Location = New System.Drawing.Point(centerX, locY)
 
                 WeightsPanel.Controls.Add(WeightRight(I))
                 RightHandles(I) = WeightRight(I).Handle
@@ -210,7 +210,7 @@ Partial Public Class PressureForm
                 .Font = fntSmall
                 .BackColor = Color.Transparent
                 .ForeColor = Color.Black
-                .Location = New System.Drawing.Point(TallWeights + RectSize.Width + 4, locY)
+                .Location = New System.Drawing.Point(centerX + RectSize.Width + 4, locY)
 
             End With
 
@@ -237,14 +237,14 @@ Partial Public Class PressureForm
             .FillStyle = FillStyle.Solid
             ' locY is now the top of the stack, so the trim mass icon sits just above the top
             ' weight. With under 35 px of room it moves to a fixed spot.
-            .Location = New System.Drawing.Point(TallWeights - 8, locY - 16)
+            .Location = New System.Drawing.Point(centerX - 8, locY - 16)
             If locY < 35 Then .Location = New System.Drawing.Point(140, 20)
             .Visible = True
         End With
         With rndShp
             .FillColor = Color.DarkRed
             .Size = New Size(8, 9)
-            .Location = New System.Drawing.Point(TallWeights - 5, locY - 26)
+            .Location = New System.Drawing.Point(centerX - 5, locY - 26)
             If locY < 35 Then .Location = New System.Drawing.Point(143, 10)
 
             .FillStyle = FillStyle.Solid
@@ -254,7 +254,7 @@ Partial Public Class PressureForm
         With lblTrim
             .BackColor = Color.Silver
             .AutoSize = True
-            .Location = New System.Drawing.Point(TallWeights + 9, locY - 17)
+            .Location = New System.Drawing.Point(centerX + 9, locY - 17)
             If locY < 35 Then .Location = New System.Drawing.Point(100, 34)
 
             .Font = New Font("Microsoft Sans Serif", 8)
@@ -274,7 +274,7 @@ Partial Public Class PressureForm
                 locPadY = locPadY - 3
                 .Text = ""
             End If
-            .Location = New System.Drawing.Point(TallWeights - 15, locPadY)
+            .Location = New System.Drawing.Point(centerX - 15, locPadY)
             .ForeColor = Color.White
             .TextAlign = ContentAlignment.MiddleCenter
             .BorderStyle = BorderStyle.FixedSingle
@@ -285,7 +285,7 @@ Partial Public Class PressureForm
             .BackColor = Color.DarkRed
             .Size = New Size(15, 30)
             .BorderStyle = BorderStyle.FixedSingle
-            .Location = New System.Drawing.Point(TallWeights - 8, locPadY + 15)
+            .Location = New System.Drawing.Point(centerX - 8, locPadY + 15)
         End With
 
         lblNomUnits = New Label
@@ -316,7 +316,7 @@ Partial Public Class PressureForm
 
 
             .Size = New Size(150, 18)
-            .Location = New System.Drawing.Point(TallWeights - 75, locPadY + 40)
+            .Location = New System.Drawing.Point(centerX - 75, locPadY + 40)
             .TextAlign = ContentAlignment.BottomCenter
             If TP.currentRange IsNot Nothing Then .Text = TP.currentRange.SerialNumber
         End With
@@ -493,7 +493,7 @@ Partial Public Class PressureForm
         End If
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles snglmultiBtn.Click
+    Private Sub snglmultiBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles snglmultiBtn.Click
         ' The form is recalculated under the old mode before the mode is flipped and the screen
         ' rebuilt.
         ReCalcForm()
@@ -562,12 +562,12 @@ Partial Public Class PressureForm
 
     Private Sub InsertPointToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertPointToolStripMenuItem.Click
 
-        Dim MouseLoc As Point = CType(sender, ToolStripMenuItem).Owner.PointToScreen(New Point(0, 0))
+        Dim menuLoc As Point = CType(sender, ToolStripMenuItem).Owner.PointToScreen(New Point(0, 0))
         Dim PntListLoc As Point = pointsList.PointToScreen(New Point(0, 0))
 
         ' The menu's top-left corner is mapped into grid coordinates to find the row the menu was
         ' opened on.
-        Dim hti As DataGridView.HitTestInfo = pointsList.HitTest(MouseLoc.X - PntListLoc.X, MouseLoc.Y - PntListLoc.Y)
+        Dim hti As DataGridView.HitTestInfo = pointsList.HitTest(menuLoc.X - PntListLoc.X, menuLoc.Y - PntListLoc.Y)
         ' Over the column header or the empty grid area there is no row to insert before.
         If hti.RowIndex < 0 Then Exit Sub
         Dim OldRow As DataGridViewRow = pointsList.Rows(hti.RowIndex)
@@ -587,10 +587,10 @@ Partial Public Class PressureForm
 
     Private Sub DeletePointToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeletePointToolStripMenuItem.Click
 
-        Dim MouseLoc As Point = CType(sender, ToolStripMenuItem).Owner.PointToScreen(New Point(0, 0))
+        Dim menuLoc As Point = CType(sender, ToolStripMenuItem).Owner.PointToScreen(New Point(0, 0))
         Dim PntListLoc As Point = pointsList.PointToScreen(New Point(0, 0))
 
-        Dim hti As DataGridView.HitTestInfo = pointsList.HitTest(MouseLoc.X - PntListLoc.X, MouseLoc.Y - PntListLoc.Y)
+        Dim hti As DataGridView.HitTestInfo = pointsList.HitTest(menuLoc.X - PntListLoc.X, menuLoc.Y - PntListLoc.Y)
 
         ' The grid's new-row placeholder cannot be removed, so it is skipped, as is the header or
         ' empty grid area, which has no row.

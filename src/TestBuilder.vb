@@ -81,7 +81,7 @@ Public Class TestBuilder
         Dim m = From n In XDocument.Load(PressureForm.calvetoFilePath).Descendants(XName.Get("TBoptions", "")) Select n.Descendants(XName.Get("column", ""))
 
         If m.Count > 0 Then
-            Dim row As Integer = 0
+            Dim displayIndex As Integer = 0
             For Each v As XElement In m(0)
                 For Each col As DataGridViewColumn In testGrid.Columns
 
@@ -93,8 +93,8 @@ Public Class TestBuilder
                             ' Shown columns take display positions in the order they appear in the
                             ' file, starting at 0. Hidden and unlisted columns keep their
                             ' positions.
-                            testGrid.Columns(col.Name).DisplayIndex = row
-                            row += 1
+                            testGrid.Columns(col.Name).DisplayIndex = displayIndex
+                            displayIndex += 1
                         Else : testGrid.Columns(col.Name).Visible = False
                         End If
                     End If

@@ -227,7 +227,7 @@ Public Class TesterInfo
 
         ' The reference is matched by certNo anywhere below pressurebalance, then the range by its
         ' name attribute.
-        Dim drift =
+        Dim matchingRanges =
             From pistonparent In doc.Descendants("pressurebalance")
             Where pistonparent...<certNo>.Value = currentRef.CertNo
             From piston In pistonparent.Descendants("range")
@@ -237,7 +237,7 @@ Public Class TesterInfo
         Dim newDrift As New XElement("drift")
         newDrift.Value = driftUpDown.Value
 
-        For Each element As XElement In drift
+        For Each element As XElement In matchingRanges
             If element.@name = currentRange.ModelRange Then
                 If element.Elements("drift").Count = 0 Then
                     element.Add(newDrift)

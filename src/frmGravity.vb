@@ -6,19 +6,19 @@ Public Class frmGravity
     ''' Handles Shown rather than Load, so this runs on every show, after the form is visible and
     ''' can be resized on screen.
     ''' </summary>
-    Private Sub frmGravity_Load(sender As Object, e As EventArgs) Handles MyBase.Shown
-        Dim prevsize As Drawing.Size
+    Private Sub frmGravity_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+        Dim deltaSize As Drawing.Size
         FullSize = Me.Size
         startSize = PressureForm.btnGravity.Size
 
         ' The dialog grows from the gravity button's size to its designed size. At i = 50 it has
         ' added half of this difference on each side.
-        prevsize = FullSize - startSize
+        deltaSize = FullSize - startSize
         Me.Size = startSize
 
         ' awesome animation
         For i As Integer = 0 To 100 Step 5
-            Me.Size = New Size(CType(startSize.Width + ((i / 100) * prevsize.Width), Integer), CType(startSize.Height + ((i / 100) * prevsize.Height), Integer))
+            Me.Size = New Size(CType(startSize.Width + ((i / 100) * deltaSize.Width), Integer), CType(startSize.Height + ((i / 100) * deltaSize.Height), Integer))
             Me.Refresh()
             ' The pause drops from 12 ms to 0 over 21 steps, so the growth speeds up toward the
             ' end.
@@ -37,7 +37,7 @@ Public Class frmGravity
         Me.Close()
     End Sub
 
-    Private Sub txtLatitude_Leave(sender As Object, e As EventArgs) Handles txtGravUnc.Leave, txtGrav.Leave
+    Private Sub txtGrav_Leave(sender As Object, e As EventArgs) Handles txtGravUnc.Leave, txtGrav.Leave
 
     End Sub
 

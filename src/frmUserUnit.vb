@@ -141,16 +141,16 @@ Public Class frmUserUnit
         e.Cancel = True
     End Sub
 
-    Private Sub Delete(ByVal e As DataGridViewRow)
+    Private Sub Delete(ByVal row As DataGridViewRow)
 
         'remove from units array, and remove from cboList
         ' Mono, removing a unit listed before the selected one, raises SelectedIndexChanged for the
         ' unit listed just before the selected one, so the selection is cleared for the removal and
         ' then restored.
         Dim selectedUnit As Object = PressureForm.cboUnits.SelectedItem
-        If PressureForm.cboUnits.Items.IndexOf(CStr(e.Cells("Unit Name").Value) + " (custom)") < PressureForm.cboUnits.SelectedIndex Then PressureForm.cboUnits.SelectedIndex = -1
-        PressureForm.cboUnits.Items.Remove(CStr(e.Cells("Unit Name").Value) + " (custom)")
-        PressureForm.Units.Remove(CStr(e.Cells("Unit Name").Value) + " (custom)")
+        If PressureForm.cboUnits.Items.IndexOf(CStr(row.Cells("Unit Name").Value) + " (custom)") < PressureForm.cboUnits.SelectedIndex Then PressureForm.cboUnits.SelectedIndex = -1
+        PressureForm.cboUnits.Items.Remove(CStr(row.Cells("Unit Name").Value) + " (custom)")
+        PressureForm.Units.Remove(CStr(row.Cells("Unit Name").Value) + " (custom)")
         If PressureForm.cboUnits.SelectedIndex < 0 Then PressureForm.cboUnits.SelectedItem = selectedUnit
         ' Removing the selected unit leaves no selection, so the combo falls back to its first
         ' item.
@@ -166,7 +166,7 @@ Public Class frmUserUnit
             'find Unit element
             For Each e2 As XmlElement In xDoc.DocumentElement("units").ChildNodes
                 ' If several entries share a name, the last one found is removed.
-                If e2("Unit").InnerText = CStr(e.Cells("Unit Name").Value) Then deleteElement = e2
+                If e2("Unit").InnerText = CStr(row.Cells("Unit Name").Value) Then deleteElement = e2
             Next
 
             'remove Unit element from XML
