@@ -965,9 +965,7 @@ Module Module1
         End Function
 
         Function getEnvUnc(ByVal pressInkPa As Double) As Double?
-            Dim x As Double?
-            x = UncEnv.getUnc(pressInkPa)
-            Return x
+            Return UncEnv.getUnc(pressInkPa)
         End Function
 
         ' this function gets returned (when an object is cast to a string) or appears in combo boxes etc

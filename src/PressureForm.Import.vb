@@ -271,9 +271,8 @@ Partial Public Class PressureForm
             ' elements. These are still checked for duplicates against pressurebalance entries
             ' in the store.
             If object1.Count = 0 Then ' our tester
-                Dim object3 = (From TestPressure In importFile.Descendants("digitalref")
-                               Select TestPressure)
-                object1 = object3
+                object1 = (From TestPressure In importFile.Descendants("digitalref")
+                           Select TestPressure)
             End If
 
 

@@ -174,7 +174,7 @@ Partial Public Class PressureForm
 
             ' The right box shows the weight's nominal pressure scaled by the current range's
             ' factor.
-            Dim tx2 As String = (TP.currentWS.Weights(I).NomP * CDbl(TP.currentRange.NomPFactor)).ToString
+            Dim tx2 As String = (TP.currentWS.Weights(I).NomP * TP.currentRange.NomPFactor).ToString
 
             Dim dblLabelWidth2 As Single = Len(tx2)
             If InStr(tx2, ".") <> 0 Then dblLabelWidth2 = dblLabelWidth2 - 1

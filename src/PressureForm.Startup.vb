@@ -24,7 +24,7 @@ Partial Public Class PressureForm
         Me.DoubleBuffered = True
         Me.Text = "CALVETO Pressure v2.1 - Calculator for Dead Weight Testers"
         lblDegC.Text = Chr(176) & "C"
-        standardData = XDocument.Parse(My.Resources.standard.ToString)
+        standardData = XDocument.Parse(My.Resources.standard)
         If checkIfXMLexists(calvetoFilePath) = False Then 'create xml file if it does not exist
             Try
                 createCALVETOFile(aplfileDir, "\APLdata.aplx")
