@@ -351,7 +351,7 @@ Module Module1
                                       * ThisPoint.currentRange.TempC / 2
             ThisPoint.currentRange.FluidDensity = Density(PressureForm.cboFluid.Text, targetPress * unitFact)
             If ThisPoint.currentRange.FluidDensity > 10 Then
-                LHead = ThisPoint.Head * 9.80665 * (ThisPoint.currentRange.FluidDensity - 1.2) / 1000000
+                LHead = ThisPoint.Head * standardGrav * (ThisPoint.currentRange.FluidDensity - 1.2) / 1000000
                 u_headDig = ThisPoint.HeadUnc / 1.73 * (ThisPoint.currentRange.FluidDensity - 1.2) * ThisPoint.Gravity / 1000000
             Else
                 LHead = targetPress * unitFact * ThisPoint.Head * 0.000000115

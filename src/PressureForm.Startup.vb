@@ -118,7 +118,7 @@ Partial Public Class PressureForm
             Catch
                 TP.Temperature = 20
                 TP.TempUnc = 1
-                TP.Gravity = 9.80665
+                TP.Gravity = standardGrav
                 TP.GravityUnc = 0.001
                 TP.HeadUnc = 10
                 TP.Head = 0
@@ -126,7 +126,7 @@ Partial Public Class PressureForm
         Else
             TP.Temperature = 20
             TP.TempUnc = 1
-            TP.Gravity = 9.80665
+            TP.Gravity = standardGrav
             TP.GravityUnc = 0.001
             TP.HeadUnc = 10
             TP.Head = 0
