@@ -412,6 +412,7 @@ Partial Public Class PressureForm
         ' The dialog opens 10 px up and left of the button.
         frmGravity.Location = btnGravity.PointToScreen(New Point(-10, -10))
         frmGravity.ShowDialog(Me)
+        frmGravity.Dispose()
 
         ReCalcForm()
 

@@ -38,6 +38,7 @@ Partial Public Class PressureForm
         Dim regCompleted = Function() (From r In XDocument.Load(calvetoFilePath).Descendants("regcompleted") Select r.Value).FirstOrDefault
         If regCompleted() <> "true" Then
             If prodRegistration.ShowDialog() <> DialogResult.OK OrElse regCompleted() = "false" Then Environment.Exit(0)
+            prodRegistration.Dispose()
         End If
         Dim lastPoint = From nm In XDocument.Load(calvetoFilePath).Descendants("savedOnExit")
                         Select pist = nm.Element("pist").Value,

@@ -95,6 +95,7 @@ Public Class frmGravity
         ' Opens the calculator 130 px left of and 1 px above this dialog's client origin.
         frmGravityCalc.Location = Me.PointToScreen(New Point(-130, -1))
         frmGravityCalc.ShowDialog(Me)
+        frmGravityCalc.Dispose()
     End Sub
 
     Private Sub frmGravity_Deactivate(sender As Object, e As EventArgs) Handles MyBase.Deactivate
